@@ -30,7 +30,7 @@ Partial Public Class ElmeRixForm
             strategyName = "MKT_" + MarketIndicator.MC_StateCode(MB_RowIndex) + MarketIndicator.MC_RLevelCode(MB_ColumnIndex)
             ApplicationLog.WriteMessage("Strategy   = " & "1" & ":" & strategyName)
 
-            RichTextBox31_Playbook.Rtf = Resources.ResourceManager.GetObject(strategyName)
+            RichTextBox31_Playbook.Rtf = Resource3.ResourceManager.GetObject(strategyName)
 
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, New System.Diagnostics.StackFrame().GetFileLineNumber)
@@ -55,7 +55,7 @@ Partial Public Class ElmeRixForm
             strategyName = "OPT_" + MarketIndicator.MC_StateCode(MB_RowIndex) + "0"
             ApplicationLog.WriteMessage("Strategy   = " & "1" & ":" & strategyName)
 
-            RichTextBox31_Playbook.Rtf = Resources.ResourceManager.GetObject(strategyName)
+            RichTextBox31_Playbook.Rtf = Resource6.ResourceManager.GetObject(strategyName)
 
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, New System.Diagnostics.StackFrame().GetFileLineNumber)

@@ -46,7 +46,7 @@ Module UI_Functions
             With ElmeRixForm.ComboBox12_Futures_Symbols
                 .Items.Clear()
                 list = New List(Of String)
-                list = ApplicationDefine.MarketIndicator.GetSymbolList(FilterContract:=False)
+                list = ApplicationDefine.MarketIndicator.GetSymbolList(fullList:=False)
                 ' A Nothing list leaves the symbol box empty and does not raise an error.
                 If Not list Is Nothing Then
                     For Each symbol In list

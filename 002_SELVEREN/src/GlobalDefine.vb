@@ -17,6 +17,13 @@ Public Module GlobalDefine
         S011
         S021
         S031
+        Standard = S001
+        Alternate = S002
+        Text = S001
+        Value = S001
+        Desktop = S001
+        TradeStationExcel = S005
+        MyColor = S005
     End Enum
 
     Public Enum OutputView

@@ -375,6 +375,15 @@ Namespace Data.Indicator
             R_EQ_DT1 = 17
             R_LT_DT1 = 18
             APMD = 19
+            UT1 = R_GT_UT1
+            MSB_R_EQ_UT2 = R_EQ_UT1
+            MSB_R_EQ_UP = R_GT_UP
+            MSB_R_EQ_DIR = R_EQ_UP
+            MSB_R_EQ_DP = R_EQ_DIR
+            MSB_R_EQ_UT3 = R_EQ_DP
+            MSB_R_EQ_DT1 = R_LT_DP
+            MSB_R_EQ_DT2 = R_EQ_DT1
+            MSB_R_EQ_DT3 = R_LT_DT1
         End Enum
 
     End Class

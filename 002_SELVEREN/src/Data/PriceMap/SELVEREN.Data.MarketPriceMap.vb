@@ -63,6 +63,13 @@ Public Class MarketPriceMap
         DL09 = 26
         MinusC = 27
         Wildcard = 28
+        UtilityCode = R
+        TrendCode = MinusC
+        Symbol = PlusC
+        Ddir = DIR
+        LastPrice = UP
+        Change = DP
+        Description = Wildcard
     End Enum
     ''' <summary>
     ''' Selects which half of a colour pair the template functions return.

@@ -23,6 +23,16 @@ Public Class TaskForm
         ReportAnalystSheetCompleteStandard
         RefreshData
         RunScript
+        ExcelDailyDetail = ExportExcel
+        Export_2_XML = ExportXML
+        Export_2_JSON = ExportJSON
+        Export_2_US_CSV = ExportCSVUSFormat
+        Export_2_Eurpean_CSV = ExportCSVEuropeanFormat
+        ExcelTraderSheetEssentialStandard = ReportTraderSheetEssentialStandard
+        ExcelTraderSheetCompleteStandard = ReportTraderSheetCompleteStandard
+        ExcelTraderSheetCompleteWhole = ReportTraderSheetCompleteWhole
+        ExcelTraderSheetCompleteDecimal = ReportTraderSheetCompleteDecimal
+        ExcelAnalystSheetCompleteStandard = ReportAnalystSheetCompleteStandard
     End Enum
     ''' <summary>
     ''' Only the RunScript path reads Indent, Delimiter, ExcelSheet, OutputView and OutputStyle. The

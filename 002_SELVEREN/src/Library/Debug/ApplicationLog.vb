@@ -285,6 +285,11 @@ Namespace Library.Debug
             InformationEvent = 0
             WarningEvent = 1
             ErrorEvent = 2
+            Unknown = 3
+            Information = InformationEvent
+            Note = InformationEvent
+            ErrorMessage = ErrorEvent
+            Notice_General = InformationEvent
         End Enum
 #End Region
 

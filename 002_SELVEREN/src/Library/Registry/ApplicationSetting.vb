@@ -18,6 +18,13 @@ Public Module ApplicationSetting
         ElmeRix
         JSSheet
         JSGet
+        Preferences = ElmeRix
+        CurrentUser = ElmeRix
+        Application = ElmeRix
+        MarketConnectionParameter = ElmeRix
+        MilaTor = JSSuite
+        CalraVia = JSSheet
+        DraraZo = JSGet
     End Enum
 
     ''' <summary>
@@ -58,6 +65,68 @@ Public Module ApplicationSetting
         Script5Name
         Script5Refresh
         Script5Arguments
+        Connection_Username = Username
+        Connection_Password = Password
+        Connection_Server = ServerAddress
+        Connection_SetID = OutputSet
+        DefaultOutputSet = OutputSet
+        Application_DataPath = DataDirectory
+        Application_ShowLogOnWindow = SaveTempDownloadDataFiles
+        Application_RunScript1 = Script1Refresh
+        Application_RunScript1Content = Script1Arguments
+        Application_RunScript1Title = Script1Name
+        ScriptPath1 = Script1Arguments
+        ScriptDisplay1 = Script1Name
+        ScriptHide1 = Script1Refresh
+        JSHistoryFile1Name = Script1Arguments
+        JSHistoryFile1Description = Script1Name
+        Application_RunScript2 = Script2Refresh
+        Application_RunScript2Content = Script2Arguments
+        Application_RunScript2Title = Script2Name
+        ScriptPath2 = Script2Arguments
+        ScriptDisplay2 = Script2Name
+        ScriptHide2 = Script2Refresh
+        JSHistoryFile2Name = Script2Arguments
+        JSHistoryFile2Description = Script2Name
+        Application_RunScript3 = Script3Refresh
+        Application_RunScript3Content = Script3Arguments
+        Application_RunScript3Title = Script3Name
+        ScriptPath3 = Script3Arguments
+        ScriptDisplay3 = Script3Name
+        ScriptHide3 = Script3Refresh
+        JSHistoryFile3Name = Script3Arguments
+        JSHistoryFile3Description = Script3Name
+        Application_RunScript4 = Script4Refresh
+        Application_RunScript4Content = Script4Arguments
+        Application_RunScript4Title = Script4Name
+        ScriptPath4 = Script4Arguments
+        ScriptDisplay4 = Script4Name
+        ScriptHide4 = Script4Refresh
+        JSHistoryFile4Name = Script4Arguments
+        JSHistoryFile4Description = Script4Name
+        Application_RunScript5 = Script5Refresh
+        Application_RunScript5Content = Script5Arguments
+        Application_RunScript5Title = Script5Name
+        ScriptPath5 = Script5Arguments
+        ScriptDisplay5 = Script5Name
+        ScriptHide5 = Script5Refresh
+        JSHistoryFile5Name = Script5Arguments
+        JSHistoryFile5Description = Script5Name
+        ScriptRun = AutoRefreshStart
+        RunBackgroundScriptsOnLoad = AutoRefreshStart
+        DailyRefreshTime = AutoRefreshTime
+        LastFutureOptionSetUpdate
+        DefaultLocalDataPath
+        DefaultServerDataPath
+        DefaultLocalOutputPath
+        DefaultScriptPath
+        DefaultReportTemplatePath
+        DefaultReportTemplate
+        JSHistoryFile1Path
+        JSHistoryFile2Path
+        JSHistoryFile3Path
+        JSHistoryFile4Path
+        JSHistoryFile5Path
     End Enum
 
     'Clsid

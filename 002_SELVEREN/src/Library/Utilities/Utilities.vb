@@ -15,7 +15,7 @@ Public Module Utilities
 
 #Region "Form Functions"
 
-    Public Function CenterChildToParent(ByVal child As Form, Optional ByVal parentTop As Integer = 0, Optional ByVal parentLeft As Integer = 0, Optional ByVal parentHeight As Integer = 0, Optional ByVal parentWidth As Integer = 0, Optional ByVal parent As Form = Nothing) As Point
+    Public Function CenterChildToParent(ByVal child As Windows.Forms.Form, Optional ByVal parentTop As Integer = 0, Optional ByVal parentLeft As Integer = 0, Optional ByVal parentHeight As Integer = 0, Optional ByVal parentWidth As Integer = 0, Optional ByVal parent As Windows.Forms.Form = Nothing) As Point
 
         Dim newChildLocation As Point
         Dim messageString As String = Nothing
