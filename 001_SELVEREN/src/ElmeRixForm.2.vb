@@ -99,6 +99,11 @@ Partial Public Class ElmeRixForm
         ' rather than cached, so a value saved in preferences applies on the next reload.
         Try
 
+            '' Create the shared data holders the loads fill.
+            ApplicationDefine.Symbols = New List(Of Integer)
+            ApplicationDefine.MarketIndicator = New SELVEREN.Data.Indicator.MarketIndicator(ApplicationName.ElmeRix)
+            ApplicationDefine.MarketPriceMap = New SELVEREN.Data.PriceMap.MarketPriceMap(ApplicationName.ElmeRix)
+
             '' Read data for the present trading session.
             Call LoadApplicationData(False)
 

@@ -179,14 +179,14 @@ Partial Public Class ElmeRixForm
         ApplicationLog.WriteMessage("Set 2 Indicator File: " & DataPath & "\" & IndicatorCsvFile, ApplicationLog.LogEntryType.Note)
         ApplicationLog.WriteMessage("Set 2 Pmap File: " & DataPath & "\" & PMapCsvFile, ApplicationLog.LogEntryType.Note)
 
-        If System.IO.File.Exists(".\Data\Indicator.csv") And System.IO.File.Exists(".\Data\Pmap.csv") Then
+        If System.IO.File.Exists(IO.Path.Combine("Data", "Indicator.csv")) And System.IO.File.Exists(IO.Path.Combine("Data", "Pmap.csv")) Then
             ApplicationLog.WriteMessage("Loading local data files in: .\Data", ApplicationLog.LogEntryType.Note)
             StatusStrip1_Status.Text = "Loading local data files in: .\Data"
             LocalDataFiles = True
-            DataPath = ".\Data\"
+            DataPath = "Data"
             IndicatorTmpFile = "Indicator.csv"
             PmapTmpFile = "Pmap.csv"
-        ElseIf System.IO.File.Exists(DataPath & "\" & IndicatorCsvFile) And System.IO.File.Exists(DataPath & "\" & PMapCsvFile) Then
+        ElseIf System.IO.File.Exists(IO.Path.Combine(DataPath, IndicatorCsvFile)) And System.IO.File.Exists(IO.Path.Combine(DataPath, PMapCsvFile)) Then
             ApplicationLog.WriteMessage("Loading local data files in: " & DataPath, ApplicationLog.LogEntryType.Note)
             StatusStrip1_Status.Text = "Loading local data files in: " & DataPath
             LocalDataFiles = True
@@ -232,8 +232,8 @@ Partial Public Class ElmeRixForm
                     If ApplicationSetting.Load(ApplicationSetting.RegistryPath.CurrentUser, ApplicationSetting.RegistryValue.Application_ShowLogOnWindow) = False Then
                         If LocalDataFiles = False Then
                             ' If Local Files found then don't remove as in Debug Mode.
-                            RemoveFile(DataPath & "\" & IndicatorTmpFile)
-                            RemoveFile(DataPath & "\" & PmapTmpFile)
+                            RemoveFile(IO.Path.Combine(DataPath, IndicatorTmpFile))
+                            RemoveFile(IO.Path.Combine(DataPath, PmapTmpFile))
                         End If
                     End If
                     Me.Cursor = Cursors.Default
@@ -264,15 +264,15 @@ Partial Public Class ElmeRixForm
             Me.Cursor = Cursors.WaitCursor
             System.Windows.Forms.Application.DoEvents()
 
-            MarketIndicator.Load(DataPath & "\" & IndicatorTmpFile, MarketIndicator.FileType.CSV)
-            MarketPriceMap.Load(DataPath & "\" & PmapTmpFile, MarketPriceMap.FileType.CSV)
+            MarketIndicator.Load(IO.Path.Combine(DataPath, IndicatorTmpFile), MarketIndicator.FileType.CSV)
+            MarketPriceMap.Load(IO.Path.Combine(DataPath, PmapTmpFile), MarketPriceMap.FileType.CSV)
 
             ' Remove temporary files (If not Debug option).
             If ApplicationSetting.Load(ApplicationSetting.RegistryPath.CurrentUser, ApplicationSetting.RegistryValue.Application_ShowLogOnWindow) = False Then
                 If LocalDataFiles = False Then
                     ' If Local Files found then don't remove as in Debug Mode.
-                    RemoveFile(DataPath & "\" & IndicatorTmpFile)
-                    RemoveFile(DataPath & "\" & PmapTmpFile)
+                    RemoveFile(IO.Path.Combine(DataPath, IndicatorTmpFile))
+                    RemoveFile(IO.Path.Combine(DataPath, PmapTmpFile))
                 End If
             End If
 

@@ -32,8 +32,8 @@ Namespace Library.Download
                                        Optional silent As Boolean = False,
                                        Optional ByRef statusBox As TextBox = Nothing) As Integer
             Try
-                CheckForTransferError(FTPDownloadData(username, password, "ftp://" & serverAddress & "/MarketData/" & indicatorFilename, tmpDirectory & "\" & tmpIndicatorFilename, totalBytesTransfered, silent, statusBox))
-                CheckForTransferError(FTPDownloadData(username, password, "ftp://" & serverAddress & "/MarketData/" & priceMapFilename, tmpDirectory & "\" & tmpPriceMapFilename, totalBytesTransfered, silent, statusBox))
+                CheckForTransferError(FTPDownloadData(username, password, "ftp://" & serverAddress & "/MarketData/" & indicatorFilename, IO.Path.Combine(tmpDirectory, tmpIndicatorFilename), totalBytesTransfered, silent, statusBox))
+                CheckForTransferError(FTPDownloadData(username, password, "ftp://" & serverAddress & "/MarketData/" & priceMapFilename, IO.Path.Combine(tmpDirectory, tmpPriceMapFilename), totalBytesTransfered, silent, statusBox))
                 Return 1
             Catch ex As Exception
                 Select Case ex.Message

@@ -1070,7 +1070,7 @@ Public Module ApplicationSetting
         Try
             Dim subKey As Microsoft.Win32.RegistryKey = Nothing
             'Set focus to the root
-            subKey = My.Computer.Registry.CurrentUser.OpenSubKey("\", True)
+            subKey = My.Computer.Registry.CurrentUser.OpenSubKey("", True)
             If subKey IsNot Nothing Then
                 subKey.CreateSubKey(path)
                 subKey.Close()
