@@ -324,7 +324,7 @@ Partial Public Class MarketIndicator
             value = Nothing
 
             ' Transpose only matters in Case Else. S021 converts once whatever transpose is, and
-            ' S031 runs JSMarketSymbol twice, feeding the first result back in.
+            ' S031 feeds that result through the CQG table ("SP" and "ES" give "EP").
             Select Case style
                 Case OutputStyle.S021
                     value = transformation.JSMarketSymbol(_marketSymbol(index))
@@ -332,7 +332,7 @@ Partial Public Class MarketIndicator
                     Dim jsSymbol As String = Nothing
 
                     jsSymbol = transformation.JSMarketSymbol(_marketSymbol(index))
-                    value = transformation.JSMarketSymbol(jsSymbol)
+                    value = transformation.CQGMarketSymbol(jsSymbol)
                 Case Else
                     If transpose Then
                         value = transformation.JSMarketSymbol(_marketSymbol(index))
