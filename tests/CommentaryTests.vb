@@ -26,6 +26,17 @@ Public Class CommentaryTests
     End Sub
 
     <Fact>
+    Public Sub TechnicalOutlookShowsTheStateAndSignalScoreText()
+        Dim form As ElmeRixForm = ClickOn("ES", "12/15/2026", "PictureBox_TechnicalOutlook_Click")
+        Assert.Equal("TEC_100_Y", form.RichTextBox_StructureCommentary.Text)
+        Assert.Equal("18.00 2.00 4.00 8.00", Labels(form))
+
+        form = ClickOn("GC", "12/08/2026", "PictureBox_TechnicalOutlook_Click")
+        Assert.Equal("TEC_230_A", form.RichTextBox_StructureCommentary.Text)
+        Assert.Equal("86.0 9.0 17.0 38.0", Labels(form))
+    End Sub
+
+    <Fact>
     Public Sub TradeAndHedgeCommentaryShowTheRowsStateText()
         Assert.Equal("MKT_109", ClickOn("ES", "12/15/2026", "PictureBox_TradeCommentary_Click").RichTextBox31_Playbook.Text)
         Assert.Equal("MKT_361", ClickOn("CL", "12/08/2026", "PictureBox_TradeCommentary_Click").RichTextBox31_Playbook.Text)
