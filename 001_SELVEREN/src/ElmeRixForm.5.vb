@@ -238,7 +238,7 @@ Partial Public Class ElmeRixForm
                     End If
                     Me.Cursor = Cursors.Default
                     Application.Exit()
-                    Exit Try
+                    Exit Sub
                 Else
                     ' Keep a copy of the username/password after first successful logon
                     If SaveLoginCredentialsSetting Then

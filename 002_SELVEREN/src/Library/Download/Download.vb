@@ -96,10 +96,10 @@ Namespace Library.Download
                 ElseIf ex.Message.Contains("Unable to connect to the remote server") Then
                     ApplicationLog.WriteException(ex, ID, "191")
                     Return -3
-                ElseIf ex.Message.Contains("The remote server returned an error: (530) Not logged in.") Then
+                ElseIf ex.Message.Contains("The remote server returned an error: (530)") Then
                     ApplicationLog.WriteException(ex, ID, "194")
                     Return -2
-                ElseIf ex.Message.Contains("The remote server returned an error: (550) File unavailable") Then
+                ElseIf ex.Message.Contains("The remote server returned an error: (550)") Then
                     ApplicationLog.WriteException(ex, ID, "197")
                     Return -4
                 Else
