@@ -435,14 +435,14 @@ Public Class TaskForm
     End Sub
 
     ''' <summary>
-    ''' Runs on every close, including after Cancel. It pumps 5001 Refresh and DoEvents passes so
-    ''' the final 100% bar paints and queued messages are handled before the form goes. The count is
-    ''' fixed, not a time span, so how long it takes depends on the machine.
+    ''' Runs on every close, including after Cancel. It pumps 5001 DoEvents passes so queued
+    ''' messages, the final 100% bar's paint among them, are handled before the form goes. A
+    ''' ProgressBar.Refresh in each pass hung Mono's GDI+ inside this loop. The count is fixed, not a
+    ''' time span, so how long it takes depends on the machine.
     ''' </summary>
     Private Sub ElmeRixTaskForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Wait for form to come down
         For waitLoop As Integer = 0 To 5000
-            ProgressBar.Refresh()
             Application.DoEvents()
         Next
     End Sub

@@ -815,10 +815,10 @@ Public Module Utilities
         'Form full output filename path
         Dim returnString As String = Nothing
         Try
-            ' Parts are joined with "\" and doubled separators are then collapsed. Directory
-            ' "C:\out\", name "report" and extension ".csv" become "C:\out\report.csv". Any ".."
-            ' in the parts is reduced to "." as well.
-            returnString = argOutputDirectory & "\" & argOutputFilename & "." & argOutputExtension
+            ' Parts are joined with the directory separator ("\" on Windows) and doubled "\" are
+            ' then collapsed. Directory "C:\out\", name "report" and extension ".csv" become
+            ' "C:\out\report.csv". Any ".." in the parts is reduced to "." as well.
+            returnString = argOutputDirectory & IO.Path.DirectorySeparatorChar & argOutputFilename & "." & argOutputExtension
             returnString = returnString.Replace("\\", "\")
             returnString = returnString.Replace("..", ".")
             Return returnString
@@ -1147,7 +1147,7 @@ Public Module Utilities
         Try
             ' Joins and collapses the same way as BuildOutputFilename. On failure it also prints
             ' the extension to the console.
-            returnString = argOutputDirectory & "\" & argOutputFilename & "." & argOutputExtension
+            returnString = argOutputDirectory & IO.Path.DirectorySeparatorChar & argOutputFilename & "." & argOutputExtension
             returnString = returnString.Replace("\\", "\")
             returnString = returnString.Replace("..", ".")
             Return returnString
