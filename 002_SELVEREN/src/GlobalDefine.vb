@@ -53,6 +53,6 @@ Public Module GlobalDefine
 
     Public ProfileID As String = Nothing
     Public DownloadTmpDirectory As String = IO.Path.GetTempPath & "SelmeRo"
-    Public ReportTmpDirectory As String = IO.Path.GetTempPath & "SelmeRo\Report"
+    Public ReportTmpDirectory As String = IO.Path.Combine(IO.Path.GetTempPath, "SelmeRo", "Report")
 #End Region
 End Module

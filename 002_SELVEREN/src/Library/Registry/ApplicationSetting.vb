@@ -115,7 +115,9 @@ Public Module ApplicationSetting
         ScriptRun = AutoRefreshStart
         RunBackgroundScriptsOnLoad = AutoRefreshStart
         DailyRefreshTime = AutoRefreshTime
-        LastFutureOptionSetUpdate
+        ' Read-and-discarded names: numbered past every value above, so Load serves none of them
+        ' (numbered on from DailyRefreshTime they were Username, Password, the log switches...).
+        LastFutureOptionSetUpdate = 1000
         DefaultLocalDataPath
         DefaultServerDataPath
         DefaultLocalOutputPath
