@@ -1110,7 +1110,7 @@ Public Module Utilities
     ''' <summary>
     ''' Only the first placeholder found is replaced, checked in the order HOMEPATH, DOCUMENTS,
     ''' APPDATA, JSDIR, and every occurrence of it is replaced. Any other placeholder stays literal.
-    ''' %JSDIR% becomes the Documents folder plus "\SelmeRo". A Nothing path throws into the catch,
+    ''' %JSDIR% becomes the Documents folder plus its SelmeRo folder. A Nothing path throws into the catch,
     ''' and Nothing comes back.
     ''' </summary>
     Public Function ExpendPath(ByVal originalPath As String) As String
@@ -1129,7 +1129,7 @@ Public Module Utilities
                 Return newPath
             End If
             If originalPath.Contains("%JSDIR%") Then
-                Dim newPath As String = originalPath.Replace("%JSDIR%", Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\SelmeRo")
+                Dim newPath As String = originalPath.Replace("%JSDIR%", Environment.GetFolderPath(Environment.SpecialFolder.Personal) & IO.Path.DirectorySeparatorChar & "SelmeRo")
                 Return newPath
             End If
             Return originalPath
