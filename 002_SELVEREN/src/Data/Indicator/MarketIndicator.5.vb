@@ -64,7 +64,7 @@ Partial Public Class MarketIndicator
     ''' <param name="index"></param>
     ''' <param name="style"></param>
     ''' <returns></returns>
-    Public ReadOnly Property MSB(index As Integer, MarketPriceMap As MarketPriceMap, Optional style As GlobalDefine.OutputStyle = GlobalDefine.OutputStyle.S001) As Integer
+    Public ReadOnly Property MSB(index As Integer, MarketPriceMap As MarketPriceMap, Optional style As GlobalDefine.OutputStyle = GlobalDefine.OutputStyle.S001) As String
         Get
             Dim rowIndex As Integer
             Dim columnIndex As Integer
@@ -74,24 +74,24 @@ Partial Public Class MarketIndicator
                 Case Else
                     ' A value below zero marks the slot as not yet computed. The slot is filled
                     ' once, and after that any value of zero or above is returned without
-                    ' recomputing. Every slot must already hold a numeric string, because CInt
-                    ' throws on other text.
-                    If CInt(_msb(index)) < 0 Then
+                    ' recomputing. Val reads the leading number, so a stored code such as "27X"
+                    ' counts as computed.
+                    If Val(_msb(index)) < 0 Then
                         ' The column is resolved before the row. Each lookup catches its own
                         ' errors and returns -1, and that value is then used as a dictionary key
                         ' below.
                         columnIndex = MSB_Column(index, MarketPriceMap)
                         rowIndex = MSB_Row(index)
 
-                        ' The state code and level code are joined as text, and the result is
-                        ' parsed as a single integer, so the value is positional rather than a
-                        ' sum. For example, state code "2" with level code "5" is stored as "25"
-                        ' and returned as 25. This getter has no handler, so a failed parse or a
-                        ' key missing from either dictionary raises to the caller.
+                        ' The state code and level code are joined as text, so the value is
+                        ' positional rather than a sum. For example, state code "27" with level
+                        ' code "5" gives "275", and a column of -1 (R between UP and DP, off DIR)
+                        ' gives "27X". This getter has no handler, so a key missing from either
+                        ' dictionary raises to the caller.
                         _msb(index) = MC_StateCode(rowIndex) & MC_RLevelCode(columnIndex)
                     End If
 
-                    Return CInt(_msb(index))
+                    Return _msb(index)
             End Select
         End Get
     End Property
