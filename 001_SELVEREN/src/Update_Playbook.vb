@@ -35,9 +35,8 @@ Module Update_Playbook
             _stateCode = ApplicationDefine.MarketIndicator.MC_StateCode(_state)
             ElmeRixForm.RichTextBox33_MaketState.Text = ApplicationDefine.MarketIndicator.MC_StateName(_state)
 
-            ' The MSB code is the state code followed by the R-level code, for example "353". MSB
-            ' throws when the R level could not be placed (code "X"), so the pictures below are
-            ' then left as they were.
+            ' The MSB code is the state code followed by the R-level code, for example "353", or
+            ' "27X" when the R level could not be placed; such a code has no pictures below.
             _msb = CStr(ApplicationDefine.MarketIndicator.MSB(_index, ApplicationDefine.MarketPriceMap, GlobalDefine.OutputStyle.Desktop))
             ElmeRixForm.Label40_MSB.Text = _msb
 
