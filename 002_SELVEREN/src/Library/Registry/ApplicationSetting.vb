@@ -115,8 +115,8 @@ Public Module ApplicationSetting
         ScriptRun = AutoRefreshStart
         RunBackgroundScriptsOnLoad = AutoRefreshStart
         DailyRefreshTime = AutoRefreshTime
-        ' Read-and-discarded names: numbered past every value above, so Load serves none of them
-        ' (numbered on from DailyRefreshTime they were Username, Password, the log switches...).
+        ' Names the program reads and discards: numbered past every value above, so Load serves
+        ' none of them and returns Nothing.
         LastFutureOptionSetUpdate = 1000
         DefaultLocalDataPath
         DefaultServerDataPath
