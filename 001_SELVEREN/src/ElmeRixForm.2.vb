@@ -92,6 +92,7 @@ Partial Public Class ElmeRixForm
             SELVEREN.Library.Debug.ApplicationLog.WriteException(ex, ID, "89", Nothing, False)
             System.Windows.Forms.MessageBox.Show("Application initialization error. Please contact technical support. " & System.Environment.NewLine() & "The application will now close.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
             System.Windows.Forms.Application.Exit()
+            Exit Sub
         End Try
 
         ' Data loading is kept in its own Try, so a load failure shows a different message from a
@@ -176,6 +177,7 @@ Partial Public Class ElmeRixForm
             AboutForm.ApplicationVersion = AssemblyInformation.ApplicationVersion
             AboutForm.ApplicationRelease = AssemblyInformation.ApplicationRelease
             AboutForm.ShowDialog()
+            AboutForm.Dispose()
 
         Catch ex As Exception
             SELVEREN.Library.Debug.ApplicationLog.WriteException(ex, ID, "150", Nothing, False)
@@ -194,6 +196,7 @@ Partial Public Class ElmeRixForm
             SupportForm.ApplicationVersion = AssemblyInformation.ApplicationVersion
             SupportForm.ApplicationRelease = AssemblyInformation.ApplicationRelease
             SupportForm.ShowDialog()
+            SupportForm.Dispose()
 
         Catch ex As Exception
             SELVEREN.Library.Debug.ApplicationLog.WriteException(ex, ID, "167", Nothing, False)
@@ -368,6 +371,7 @@ Partial Public Class ElmeRixForm
                 '' Get flag whether to open the spreadsheet.
                 RunFlag = TaskForm.RunFlag()
             End If
+            TaskForm.Dispose()
 
             '' Run Program if requested.
             If SELVEREN.Library.Utilities.Utilities.FileExists(FullFilePath) = True And RunFlag = True Then
@@ -423,6 +427,7 @@ Partial Public Class ElmeRixForm
                 '' Get flag whether to open the spreadsheet.
                 RunFlag = TaskForm.RunFlag()
             End If
+            TaskForm.Dispose()
 
             '' Run Program if requested.
             If SELVEREN.Library.Utilities.Utilities.FileExists(FullFilePath) = True And RunFlag = True Then
@@ -474,6 +479,7 @@ Partial Public Class ElmeRixForm
                 '' Get flag whether to open the spreadsheet.
                 RunFlag = TaskForm.RunFlag()
             End If
+            TaskForm.Dispose()
 
             '' Run Program if requested.
             If SELVEREN.Library.Utilities.Utilities.FileExists(FullFilePath) = True And RunFlag = True Then
@@ -525,6 +531,7 @@ Partial Public Class ElmeRixForm
                 '' Get flag whether to open the spreadsheet.
                 RunFlag = TaskForm.RunFlag()
             End If
+            TaskForm.Dispose()
 
             '' Run Program if requested.
             If SELVEREN.Library.Utilities.Utilities.FileExists(FullFilePath) = True And RunFlag = True Then
@@ -576,6 +583,7 @@ Partial Public Class ElmeRixForm
                 '' Get flag whether to open the spreadsheet.
                 RunFlag = TaskForm.RunFlag()
             End If
+            TaskForm.Dispose()
 
             '' Run Program if requested.
             If SELVEREN.Library.Utilities.Utilities.FileExists(FullFilePath) = True And RunFlag = True Then
@@ -645,6 +653,7 @@ Partial Public Class ElmeRixForm
                     TaskForm.ShowDialog()
                 End If
             End If
+            TaskForm.Dispose()
 
         Catch ex As Exception
             SELVEREN.Library.Debug.ApplicationLog.WriteException(ex, ID, "512", Nothing, False)
