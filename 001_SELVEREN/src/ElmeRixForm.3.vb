@@ -16,50 +16,51 @@ Partial Public Class ElmeRixForm
     ''' </summary>
     Private Sub MenuItem_Export_XML_Click(sender As Object, e As EventArgs) Handles MenuItem_Export_XML.Click
         Try
-            Dim TaskForm As New SELVEREN.Form.Task.TaskForm
-            TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
-            TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
-            ' Latest and oldest are both set to the selected date, so the export covers that one
-            ' trading day. With no date selected, ToString throws, the error is logged, and no
-            ' dialog opens.
-            TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
-            TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
-            ' The SelmeRo subfolder is only used if it already exists; it is never created here.
-            ' Otherwise the dialog opens in My Documents.
-            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
-            Else
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-            End If
-            ' The default name is "JSData_" plus month, day and four-digit year, then 24-hour time
-            ' and milliseconds. Two exports in the same second still get different names.
-            SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
-            SaveFileDialog1.Title = "Save Export Data File"
-            SaveFileDialog1.CheckFileExists = False
-            SaveFileDialog1.CheckPathExists = True
-            SaveFileDialog1.DefaultExt = "xml"
-            SaveFileDialog1.Filter = "XML Files (*.xml)|*.xml"
-            SaveFileDialog1.FilterIndex = 1
-            ' Puts the process current directory back after the dialog closes, so browsing folders
-            ' does not change relative paths used elsewhere.
-            SaveFileDialog1.RestoreDirectory = True
-            If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                ' An existing file is deleted before the task starts. If deletion fails, the
-                ' export is not started and the user is told the file may be in use.
-                If Utilities.FileExists(SaveFileDialog1.FileName) Then
-                    If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+            Using TaskForm As New SELVEREN.Form.Task.TaskForm
+                TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
+                TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
+                ' Latest and oldest are both set to the selected date, so the export covers that one
+                ' trading day. With no date selected, ToString throws, the error is logged, and no
+                ' dialog opens.
+                TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
+                TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
+                ' The SelmeRo subfolder is only used if it already exists; it is never created here.
+                ' Otherwise the dialog opens in My Documents.
+                If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
+                Else
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+                End If
+                ' The default name is "JSData_" plus month, day and four-digit year, then 24-hour time
+                ' and milliseconds. Two exports in the same second still get different names.
+                SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
+                SaveFileDialog1.Title = "Save Export Data File"
+                SaveFileDialog1.CheckFileExists = False
+                SaveFileDialog1.CheckPathExists = True
+                SaveFileDialog1.DefaultExt = "xml"
+                SaveFileDialog1.Filter = "XML Files (*.xml)|*.xml"
+                SaveFileDialog1.FilterIndex = 1
+                ' Puts the process current directory back after the dialog closes, so browsing folders
+                ' does not change relative paths used elsewhere.
+                SaveFileDialog1.RestoreDirectory = True
+                If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    ' An existing file is deleted before the task starts. If deletion fails, the
+                    ' export is not started and the user is told the file may be in use.
+                    If Utilities.FileExists(SaveFileDialog1.FileName) Then
+                        If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+                            TaskForm.FileName = SaveFileDialog1.FileName
+                            TaskForm.TaskToRun = TaskType.Export_2_XML
+                            TaskForm.ShowDialog()
+                        Else
+                            MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End If
+                    Else
                         TaskForm.FileName = SaveFileDialog1.FileName
                         TaskForm.TaskToRun = TaskType.Export_2_XML
                         TaskForm.ShowDialog()
-                    Else
-                        MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                Else
-                    TaskForm.FileName = SaveFileDialog1.FileName
-                    TaskForm.TaskToRun = TaskType.Export_2_XML
-                    TaskForm.ShowDialog()
                 End If
-            End If
+            End Using
         Catch ex As Exception
             ' Each handler logs under its own code, so the log shows which menu action failed.
             ApplicationLog.WriteException(ex, ID, "562", Nothing, False)
@@ -71,39 +72,40 @@ Partial Public Class ElmeRixForm
     ''' </summary>
     Private Sub MenuItem_Export_JSON_Click(sender As Object, e As EventArgs) Handles MenuItem_Export_JSON.Click
         Try
-            Dim TaskForm As New SELVEREN.Form.Task.TaskForm
-            TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
-            TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
-            TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
-            TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
-            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
-            Else
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-            End If
-            SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
-            SaveFileDialog1.Title = "Save Export Data File"
-            SaveFileDialog1.CheckFileExists = False
-            SaveFileDialog1.CheckPathExists = True
-            SaveFileDialog1.DefaultExt = "json"
-            SaveFileDialog1.Filter = "JSON Files (*.json)|*.json"
-            SaveFileDialog1.FilterIndex = 1
-            SaveFileDialog1.RestoreDirectory = True
-            If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                If Utilities.FileExists(SaveFileDialog1.FileName) Then
-                    If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+            Using TaskForm As New SELVEREN.Form.Task.TaskForm
+                TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
+                TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
+                TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
+                TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
+                If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
+                Else
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+                End If
+                SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
+                SaveFileDialog1.Title = "Save Export Data File"
+                SaveFileDialog1.CheckFileExists = False
+                SaveFileDialog1.CheckPathExists = True
+                SaveFileDialog1.DefaultExt = "json"
+                SaveFileDialog1.Filter = "JSON Files (*.json)|*.json"
+                SaveFileDialog1.FilterIndex = 1
+                SaveFileDialog1.RestoreDirectory = True
+                If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    If Utilities.FileExists(SaveFileDialog1.FileName) Then
+                        If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+                            TaskForm.FileName = SaveFileDialog1.FileName
+                            TaskForm.TaskToRun = TaskType.Export_2_JSON
+                            TaskForm.ShowDialog()
+                        Else
+                            MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End If
+                    Else
                         TaskForm.FileName = SaveFileDialog1.FileName
                         TaskForm.TaskToRun = TaskType.Export_2_JSON
                         TaskForm.ShowDialog()
-                    Else
-                        MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                Else
-                    TaskForm.FileName = SaveFileDialog1.FileName
-                    TaskForm.TaskToRun = TaskType.Export_2_JSON
-                    TaskForm.ShowDialog()
                 End If
-            End If
+            End Using
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "612", Nothing, False)
         End Try
@@ -114,39 +116,40 @@ Partial Public Class ElmeRixForm
     ''' </summary>
     Private Sub MenuItem_Export_CSV_US_Click(sender As Object, e As EventArgs) Handles MenuItem_Export_CSV_US.Click
         Try
-            Dim TaskForm As New SELVEREN.Form.Task.TaskForm
-            TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
-            TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
-            TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
-            TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
-            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
-            Else
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-            End If
-            SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
-            SaveFileDialog1.Title = "Save Export Data File"
-            SaveFileDialog1.CheckFileExists = False
-            SaveFileDialog1.CheckPathExists = True
-            SaveFileDialog1.DefaultExt = "csv"
-            SaveFileDialog1.Filter = "CSV Files (*.csv)|*.csv"
-            SaveFileDialog1.FilterIndex = 1
-            SaveFileDialog1.RestoreDirectory = True
-            If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                If Utilities.FileExists(SaveFileDialog1.FileName) Then
-                    If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+            Using TaskForm As New SELVEREN.Form.Task.TaskForm
+                TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
+                TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
+                TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
+                TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
+                If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
+                Else
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+                End If
+                SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
+                SaveFileDialog1.Title = "Save Export Data File"
+                SaveFileDialog1.CheckFileExists = False
+                SaveFileDialog1.CheckPathExists = True
+                SaveFileDialog1.DefaultExt = "csv"
+                SaveFileDialog1.Filter = "CSV Files (*.csv)|*.csv"
+                SaveFileDialog1.FilterIndex = 1
+                SaveFileDialog1.RestoreDirectory = True
+                If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    If Utilities.FileExists(SaveFileDialog1.FileName) Then
+                        If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+                            TaskForm.FileName = SaveFileDialog1.FileName
+                            TaskForm.TaskToRun = TaskType.Export_2_US_CSV
+                            TaskForm.ShowDialog()
+                        Else
+                            MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End If
+                    Else
                         TaskForm.FileName = SaveFileDialog1.FileName
                         TaskForm.TaskToRun = TaskType.Export_2_US_CSV
                         TaskForm.ShowDialog()
-                    Else
-                        MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                Else
-                    TaskForm.FileName = SaveFileDialog1.FileName
-                    TaskForm.TaskToRun = TaskType.Export_2_US_CSV
-                    TaskForm.ShowDialog()
                 End If
-            End If
+            End Using
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "662", Nothing, False)
         End Try
@@ -157,39 +160,40 @@ Partial Public Class ElmeRixForm
     ''' </summary>
     Private Sub MenuItem_Export_CSV_Eurpean_Click(sender As Object, e As EventArgs) Handles MenuItem_Export_CSV_Eurpean.Click
         Try
-            Dim TaskForm As New SELVEREN.Form.Task.TaskForm
-            TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
-            TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
-            TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
-            TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
-            If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
-            Else
-                SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-            End If
-            SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
-            SaveFileDialog1.Title = "Save Export Data File"
-            SaveFileDialog1.CheckFileExists = False
-            SaveFileDialog1.CheckPathExists = True
-            SaveFileDialog1.DefaultExt = "csv"
-            SaveFileDialog1.Filter = "CSV Files (*.csv)|*.csv"
-            SaveFileDialog1.FilterIndex = 1
-            SaveFileDialog1.RestoreDirectory = True
-            If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                If Utilities.FileExists(SaveFileDialog1.FileName) Then
-                    If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+            Using TaskForm As New SELVEREN.Form.Task.TaskForm
+                TaskForm.MarketIndicator = ApplicationDefine.MarketIndicator
+                TaskForm.MarketPriceMap = ApplicationDefine.MarketPriceMap
+                TaskForm.DateLatest = ComboBox10_Futures_Date.SelectedItem.ToString
+                TaskForm.DateOldest = ComboBox10_Futures_Date.SelectedItem.ToString
+                If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo") Then
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\SelmeRo"
+                Else
+                    SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+                End If
+                SaveFileDialog1.FileName = "JSData_" + Date.Now.ToString("MMddyyyy_HHmmss_fff")
+                SaveFileDialog1.Title = "Save Export Data File"
+                SaveFileDialog1.CheckFileExists = False
+                SaveFileDialog1.CheckPathExists = True
+                SaveFileDialog1.DefaultExt = "csv"
+                SaveFileDialog1.Filter = "CSV Files (*.csv)|*.csv"
+                SaveFileDialog1.FilterIndex = 1
+                SaveFileDialog1.RestoreDirectory = True
+                If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    If Utilities.FileExists(SaveFileDialog1.FileName) Then
+                        If Utilities.RemoveFile(SaveFileDialog1.FileName) Then
+                            TaskForm.FileName = SaveFileDialog1.FileName
+                            TaskForm.TaskToRun = TaskType.Export_2_Eurpean_CSV
+                            TaskForm.ShowDialog()
+                        Else
+                            MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End If
+                    Else
                         TaskForm.FileName = SaveFileDialog1.FileName
                         TaskForm.TaskToRun = TaskType.Export_2_Eurpean_CSV
                         TaskForm.ShowDialog()
-                    Else
-                        MessageBox.Show("Error: Cannot save to file: " & SaveFileDialog1.FileName & " Please make sure no other applications are using the file.", "ElmeRix", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                Else
-                    TaskForm.FileName = SaveFileDialog1.FileName
-                    TaskForm.TaskToRun = TaskType.Export_2_Eurpean_CSV
-                    TaskForm.ShowDialog()
                 End If
-            End If
+            End Using
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "712", Nothing, False)
         End Try
