@@ -25,7 +25,7 @@ Partial Public Class ElmeRixForm
         Dim _apmd_state As Integer = -1
         Dim _msb As Integer = -1
         ' This brush takes the cell's own back colour, so the fill below keeps the style's
-        ' background. It is the brush released in the Finally block.
+        ' background. It is released in the Finally block.
         Dim _apmd_color As SolidBrush = New SolidBrush(e.CellStyle.BackColor)
         Dim _font = New Font("Arial", 7, FontStyle.Bold)
         Dim _text_color As SolidBrush = New SolidBrush(Color.Black)
@@ -39,7 +39,7 @@ Partial Public Class ElmeRixForm
             ' Indicator values are computed only when the setting is on and the cell is not "N/A".
             ' Otherwise _text_color stays black and _apmd_state and _msb stay -1.
             If ApplicationDefine.ShowGridIndicatorsSetting = True Then
-                If e.Value.ToString = "N/A" Then
+                If e.Value Is Nothing OrElse e.Value.ToString = "N/A" Then
                 Else
                     ' The wait cursor and status text are set for every painted cell and reset in
                     ' Finally. DoEvents lets the status label repaint while the indicator lookups
@@ -54,6 +54,7 @@ Partial Public Class ElmeRixForm
                     ' decides whether a summary is drawn.
                     _msb = ApplicationDefine.MarketIndicator.MSB_Column(e.RowIndex, e.ColumnIndex, ComboBox10_Futures_Date.SelectedIndex, ApplicationDefine.MarketPriceMap, GlobalDefine.OutputStyle.TradeStationExcel)
 
+                    _text_color.Dispose()
                     'requires font color to be set to black or white based on state
                     Select Case ComboBox11_Futures_Indicator.SelectedItem.ToString
                         ' Cases R>UT1 through R<DT1 pair with MSB_Column codes 1 to 9. Text turns
@@ -195,6 +196,8 @@ Partial Public Class ElmeRixForm
             ' status text. If the error comes before e.Handled is set, the grid paints the cell
             ' itself.
             _apmd_color.Dispose()
+            _text_color.Dispose()
+            _font.Dispose()
             Me.Cursor = Cursors.Default
             StatusStrip1_Status.Text = ReadyMessage()
         End Try
