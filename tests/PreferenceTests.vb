@@ -81,6 +81,19 @@ Public Class PreferenceTests
                       Assert.False(dialog.Visible)
                       Assert.True(dialog.RefreshData)
                       Assert.Equal("12345678", ApplicationSetting.Load(ApplicationSetting.RegistryPath.Application, ApplicationSetting.RegistryValue.OutputSet))
+
+                      ' A box of spaces is a blank box: it saves, and the dialog opens again showing it blank.
+                      ApplicationSetting.Save(ApplicationSetting.RegistryPath.Application, ApplicationSetting.RegistryValue.Script1Name, "Kept Script")
+                      dialog = New ElmeRixPreferenceForm()
+                      dialog.Show()
+                      dialog.TextBox1_OutputSet.Text = "   "
+                      dialog.Button2_Save.PerformClick()
+                      Assert.False(dialog.Visible)
+                      Dim reopened As New ElmeRixPreferenceForm()
+                      reopened.Show()
+                      Assert.Equal("", reopened.TextBox1_OutputSet.Text)
+                      Assert.Equal("Kept Script", reopened.TextBox11_Script1_Name.Text)
+                      reopened.Close()
                   End Sub)
     End Sub
 

@@ -51,8 +51,8 @@ Partial Public Class ElmeRixPreferenceForm
         Dim outputSet As String = ApplicationSetting.Load(ApplicationSetting.RegistryPath.Application, ApplicationSetting.RegistryValue.OutputSet)
         ' A leading "0" or "F" marks a stored output set that is shown as a blank box. Save writes
         ' "00000010" for a blank box, so a blank entry comes back blank after a save and reload.
-        ' The stored value needs at least one character for Substring(0, 1).
-        If outputSet.Substring(0, 1) = "0" Or outputSet.Substring(0, 1) = "F" Then
+        ' An empty stored value is also shown as a blank box.
+        If String.IsNullOrEmpty(outputSet) OrElse outputSet.Substring(0, 1) = "0" OrElse outputSet.Substring(0, 1) = "F" Then
             TextBox1_OutputSet.Text = ""
         Else
             TextBox1_OutputSet.Text = outputSet
@@ -182,7 +182,7 @@ Partial Public Class ElmeRixPreferenceForm
         End If
 
         ' determine if data will need to be refreshed on calling screen
-        If _originalOutputSet <> TextBox1_OutputSet.Text Then
+        If _originalOutputSet <> TextBox1_OutputSet.Text.Trim Then
             RefreshData = True
         End If
 
