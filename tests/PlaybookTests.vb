@@ -20,6 +20,10 @@ Public Class PlaybookTests
         Assert.Equal("109", form.Label40_MSB.Text)
         Assert.Equal({"NEU", "-1", "-13"}, Column1(form.DataGrid32_MCVGrid))
         Assert.Equal({"6", "0", "4", "8", "1", "5"}, Column1(form.DataGrid32_MCCGrid))
+        ' Each reading stays readable: its text colour is not its cell colour.
+        For Each row As DataGridViewRow In form.DataGrid32_MCCGrid.Rows
+            Assert.NotEqual(row.Cells(1).Style.BackColor, row.Cells(1).Style.ForeColor)
+        Next
         Assert.Equal({3.0, 5.0, 8.0, -3.0, -1.0, 1.0, 3.0, 2.0, -8.0, -1.0}, form.Chart32_MCVPlot.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray)
         Assert.Equal("E-mini S&P 500 - Z26", form.Label_State_ContractDescription.Text)
         Assert.Equal("E-mini S&P 500 - Z26", form.StatusStrip1_ContractDescription.Text)

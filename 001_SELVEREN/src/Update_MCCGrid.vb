@@ -11,8 +11,9 @@ Module Update_MCCGrid
         Dim strTmpDate As String = ""
 
         Try
-            ' With no symbol selected nothing is written and the grid is left unchanged.
-            If ElmeRixForm.ComboBox12_Futures_Symbols.SelectedIndex <> -1 Then
+            ' With no symbol or date selected nothing is written and the grid is left unchanged.
+            If ElmeRixForm.ComboBox12_Futures_Symbols.SelectedIndex <> -1 AndAlso _
+               ElmeRixForm.ComboBox10_Futures_Date.SelectedItem IsNot Nothing Then
 
                 For i As Integer = 0 To ApplicationDefine.MarketIndicator.Count() - 1
                     strTmpDate = ApplicationDefine.MarketIndicator.DisplayDate(i)
@@ -30,7 +31,7 @@ Module Update_MCCGrid
                         ' cell shows the Text form. CInt rounds half to even, so 2.5 is passed as
                         ' 2 and 3.5 as 4.
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(0).Cells(1).Style.ForeColor = _
-                            ApplicationDefine.MarketIndicator.MAC_BackColor(CInt(ApplicationDefine.MarketIndicator.MAC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
+                            ApplicationDefine.MarketIndicator.MAC_ForeColor(CInt(ApplicationDefine.MarketIndicator.MAC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(0).Cells(1).Style.BackColor = _
                             ApplicationDefine.MarketIndicator.MAC_BackColor(CInt(ApplicationDefine.MarketIndicator.MAC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
 
@@ -38,7 +39,7 @@ Module Update_MCCGrid
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(1).Cells(1).Value = _
                             ApplicationDefine.MarketIndicator.DMI(i, GlobalDefine.OutputStyle.Text).ToString
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(1).Cells(1).Style.ForeColor = _
-                            ApplicationDefine.MarketIndicator.DMI_BackColor(CInt(ApplicationDefine.MarketIndicator.DMI(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
+                            ApplicationDefine.MarketIndicator.DMI_ForeColor(CInt(ApplicationDefine.MarketIndicator.DMI(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(1).Cells(1).Style.BackColor = _
                             ApplicationDefine.MarketIndicator.DMI_BackColor(CInt(ApplicationDefine.MarketIndicator.DMI(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
 
@@ -46,7 +47,7 @@ Module Update_MCCGrid
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(2).Cells(1).Value = _
                             ApplicationDefine.MarketIndicator.ADX(i, GlobalDefine.OutputStyle.Text).ToString
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(2).Cells(1).Style.ForeColor = _
-                            ApplicationDefine.MarketIndicator.ADX_BackColor(CInt(ApplicationDefine.MarketIndicator.ADX(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
+                            ApplicationDefine.MarketIndicator.ADX_ForeColor(CInt(ApplicationDefine.MarketIndicator.ADX(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(2).Cells(1).Style.BackColor = _
                             ApplicationDefine.MarketIndicator.ADX_BackColor(CInt(ApplicationDefine.MarketIndicator.ADX(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
 
@@ -54,7 +55,7 @@ Module Update_MCCGrid
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(3).Cells(1).Value = _
                             ApplicationDefine.MarketIndicator.RSI(i, GlobalDefine.OutputStyle.Text).ToString
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(3).Cells(1).Style.ForeColor = _
-                            ApplicationDefine.MarketIndicator.RSI_BackColor(CInt(ApplicationDefine.MarketIndicator.RSI(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
+                            ApplicationDefine.MarketIndicator.RSI_ForeColor(CInt(ApplicationDefine.MarketIndicator.RSI(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(3).Cells(1).Style.BackColor = _
                             ApplicationDefine.MarketIndicator.RSI_BackColor(CInt(ApplicationDefine.MarketIndicator.RSI(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
 
@@ -62,7 +63,7 @@ Module Update_MCCGrid
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(4).Cells(1).Value = _
                             ApplicationDefine.MarketIndicator.SSTOC(i, GlobalDefine.OutputStyle.Text).ToString
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(4).Cells(1).Style.ForeColor = _
-                            ApplicationDefine.MarketIndicator.SSTOC_BackColor(CInt(ApplicationDefine.MarketIndicator.SSTOC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
+                            ApplicationDefine.MarketIndicator.SSTOC_ForeColor(CInt(ApplicationDefine.MarketIndicator.SSTOC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(4).Cells(1).Style.BackColor = _
                             ApplicationDefine.MarketIndicator.SSTOC_BackColor(CInt(ApplicationDefine.MarketIndicator.SSTOC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
 
@@ -70,7 +71,7 @@ Module Update_MCCGrid
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(5).Cells(1).Value = _
                             ApplicationDefine.MarketIndicator.DC(i, GlobalDefine.OutputStyle.Text).ToString
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(5).Cells(1).Style.ForeColor = _
-                            ApplicationDefine.MarketIndicator.DC_BackColor(CInt(ApplicationDefine.MarketIndicator.DC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
+                            ApplicationDefine.MarketIndicator.DC_ForeColor(CInt(ApplicationDefine.MarketIndicator.DC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
                         ElmeRixForm.DataGrid32_MCCGrid.Rows(5).Cells(1).Style.BackColor = _
                             ApplicationDefine.MarketIndicator.DC_BackColor(CInt(ApplicationDefine.MarketIndicator.DC(i, GlobalDefine.OutputStyle.Value)), GlobalDefine.OutputStyle.Text)
 
