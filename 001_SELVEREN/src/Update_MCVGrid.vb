@@ -10,7 +10,8 @@ Module Update_MCVGrid
         Dim strTmpDate As String = ""
 
         Try
-            If ElmeRixForm.ComboBox12_Futures_Symbols.SelectedIndex <> -1 Then
+            If ElmeRixForm.ComboBox12_Futures_Symbols.SelectedIndex <> -1 AndAlso _
+               ElmeRixForm.ComboBox10_Futures_Date.SelectedItem IsNot Nothing Then
 
                 For i As Integer = 0 To ApplicationDefine.MarketIndicator.Count() - 1
                     strTmpDate = ApplicationDefine.MarketIndicator.DisplayDate(i)
