@@ -303,8 +303,8 @@ Module Update_MarketGrid
 
                     Else
                         ' Contracts on the chosen date whose symbol is not among the 49 still
-                        ' go into Symbols but get no cell. Symbols therefore holds every
-                        ' contract for the date in contract-index order, not in grid order.
+                        ' go into Symbols but get no cell. They are placed after the grid
+                        ' entries once the loop has finished.
                         Symbols.Add(Index_Contract)
 
                     End If
@@ -315,8 +315,16 @@ Module Update_MarketGrid
             ' are still built, and unmatched slots show "N/A".
             Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "1173", Nothing, False)
         End Try
-        ' If building any row throws, the remaining rows, all tooltips and the slot 0 restore
-        ' are skipped.
+        ' Move the filled slots to the front of Symbols in grid order, so the colouring pass
+        ' reads them in the same order as the cells.
+        For Slot As Integer = 48 To 0 Step -1
+            If Index_Symbol(Slot) <> 0 Then
+                Symbols.Remove(Index_Symbol(Slot))
+                Symbols.Insert(0, Index_Symbol(Slot))
+            End If
+        Next
+        ' If building any row throws, the remaining rows and all tooltips are skipped. Slot 0
+        ' is still restored.
         Try
             ' Add rows to the DataGrid
             Dim Row As String() = {MarketIndicator.MarketSymbol(Index_Symbol(0), GlobalDefine.OutputStyle.Standard, True), MarketIndicator.MarketSymbol(Index_Symbol(1), GlobalDefine.OutputStyle.Standard, True), MarketIndicator.MarketSymbol(Index_Symbol(2), GlobalDefine.OutputStyle.Standard, True),
@@ -414,15 +422,15 @@ Module Update_MarketGrid
                 .Rows(6).Cells(6).ToolTipText = GetContractToolTip(Index_Symbol(48))
             End With
 
-            ' Slot 0 is restored only after all 49 tooltips are set, because unfilled cells
-            ' asked for contract 0 while it still held the "N/A" placeholder and an empty
-            ' description. This sits inside the Try, so it runs only when every row and
-            ' tooltip line has succeeded. On an exception, slot 0 keeps "N/A" and "" until the
-            ' next call saves and restores it again.
-            MarketIndicator.MarketSymbol(0, GlobalDefine.OutputStyle.Standard, True) = Master_ContractSymbol
-            MarketIndicator.MarketDescription(0, GlobalDefine.OutputStyle.Standard) = Master_Description
         Catch ex As Exception
             Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "1259", Nothing, False)
+        Finally
+            ' Slot 0 is restored only after all 49 tooltips are set, because unfilled cells
+            ' asked for contract 0 while it still held the "N/A" placeholder and an empty
+            ' description. This sits in the Finally, so it runs even when a row or tooltip
+            ' line throws.
+            MarketIndicator.MarketSymbol(0, GlobalDefine.OutputStyle.Standard, True) = Master_ContractSymbol
+            MarketIndicator.MarketDescription(0, GlobalDefine.OutputStyle.Standard) = Master_Description
         End Try
     End Sub
     ''' <summary>
