@@ -78,10 +78,13 @@ Partial Public Class MarketIndicator
                     ' counts as computed.
                     If Val(_msb(index)) < 0 Then
                         ' The column is resolved before the row. Each lookup catches its own
-                        ' errors and returns -1, and that value is then used as a dictionary key
-                        ' below.
+                        ' errors and returns -1. A column of -1 has its own level code, but a row
+                        ' of -1 has no state code, so -1 is returned without filling the slot.
                         columnIndex = MSB_Column(index, MarketPriceMap)
                         rowIndex = MSB_Row(index)
+                        If rowIndex < 0 Then
+                            Return -1
+                        End If
 
                         ' The state code and level code are joined as text, so the value is
                         ' positional rather than a sum. For example, state code "27" with level
