@@ -62,7 +62,7 @@ Namespace Data.Indicator
                   End If
 
                   'check to see if first record
-                  If parsedFile.LineNumber = 3 Then
+                  If parsedFile.LineNumber = 3 OrElse (parsedFile.LineNumber = -1 AndAlso _listDate.Length = 2) Then
 
                      'get current date-id pair
                      dateCurrent = FormatDateStringToUSFormat(curFields(0))
@@ -218,9 +218,9 @@ Namespace Data.Indicator
 
             'get list of duplicate symbols
             Dim duplicateList As List(Of String)
-            ' Returns Nothing for one slot or fewer, so .Count throws. A header-only or empty file
-            ' ends in the Catch and Load throws.
+            ' Returns Nothing for one slot or fewer, which is treated as an empty list.
             duplicateList = GetDuplicateSymbolList()
+            If duplicateList Is Nothing Then duplicateList = New List(Of String)
             _duplicateCount = duplicateList.Count
 
             If _duplicateCount > 0 Then
