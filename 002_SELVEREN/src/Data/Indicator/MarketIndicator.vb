@@ -349,7 +349,7 @@ Partial Public Class MarketIndicator
             Dim transformation As New DataTransformation
 
             If transpose Then
-                _marketSymbol(index) = transformation.SystemMarketSymbol(_marketSymbol(index))
+                value = transformation.SystemMarketSymbol(value)
             Else
                 _marketSymbol(index) = value
             End If
