@@ -1166,6 +1166,10 @@ Public Class MarketPriceMap
                     ' stored again.
                     If previousDate = currentLine(0) And previousSummary = currentLine(1) And previousRowSequence = currentLine(14) Then
                         'We already have this priceMap Line
+                        If fileParser.EndOfData AndAlso _listDate.Length > 1 Then
+                            'Drop the empty slot that was added for this last line
+                            ResizeArrays(_listDate.Length - 2, preserveData:=True)
+                        End If
                     Else
                         'We currently have the new current line
                         'Check to make sure we are not at the array size
@@ -1297,6 +1301,12 @@ Public Class MarketPriceMap
                 Return False
             End If
         Else
+            _pricemapSetSymbol = Nothing
+            _pricemapSetDate = Nothing
+            _pricemapDirIndex = -1
+            _rIndex = -1
+            _minusCIndex = -1
+            _plusCIndex = -1
             Debug.ApplicationLog.WriteMessage("PriceMap Not Found - Symbol: " & pricemapSymbol & " Date: " & pricemapDate, Debug.ApplicationLog.LogEntryType.WarningEvent, False)
             Return False
         End If
@@ -1963,7 +1973,7 @@ Public Class MarketPriceMap
             End If
             '   -c (downDistance)
             '       Check if we have DL09 (13 measured in array index)
-            If downDistance > 12 Then
+            If downDistance > 12 Or _minusCIndex = -1 Then
                 'Out of range
                 _minusCIndex = _pricemapDirIndex + ConvertTypeToDirBaseIndex(IndicatorType.DL09)
             End If
