@@ -100,6 +100,7 @@ Public Class AboutForm
         termsForm.StartPosition = FormStartPosition.CenterParent
         ' ShowDialog blocks here until the terms form is closed.
         termsForm.ShowDialog()
+        termsForm.Dispose()
     End Sub
     ''' <summary>
     ''' Request event to close this interface
