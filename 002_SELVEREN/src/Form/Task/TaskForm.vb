@@ -229,6 +229,7 @@ Public Class TaskForm
         ProgressBar.Value = 100
         ' Indicate the user canceled 
         _runFlag = False
+        _cancelButtonPressed = True
         Me.Close()
     End Sub
 
