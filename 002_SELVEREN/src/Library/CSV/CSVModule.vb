@@ -287,25 +287,25 @@ Namespace Library.CSV
                         ' Decimal places come from SymbolDecimalLength for this symbol. With a
                         ' length of 2, a value of 1.5 is written as 1.50. The _T column before it
                         ' goes through CStr without this formatting.
-                        marketTickSizeFmt = marketTickSize.ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
                         sb.Append(marketTickSizeFmt)
                         sb.Append(argDelimiter)
                         sb.Append(CStr(marketIndicator.VAR(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
                         sb.Append(argDelimiter)
                         marketTickSize = marketIndicator.VAR_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
-                        marketTickSizeFmt = marketTickSize.ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
                         sb.Append(marketTickSizeFmt)
                         sb.Append(argDelimiter)
                         sb.Append(CStr(marketIndicator.AD(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
                         sb.Append(argDelimiter)
                         marketTickSize = marketIndicator.AD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
-                        marketTickSizeFmt = marketTickSize.ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
                         sb.Append(marketTickSizeFmt)
                         sb.Append(argDelimiter)
                         sb.Append(CStr(marketIndicator.MSD(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
                         sb.Append(argDelimiter)
                         marketTickSize = marketIndicator.MSD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
-                        marketTickSizeFmt = marketTickSize.ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
                         sb.Append(marketTickSizeFmt)
                         sb.Append(argDelimiter)
                         ' The three R readings, in styles S002, S003 and S004, fill JS_R_S, JS_R_W
@@ -949,7 +949,7 @@ Namespace Library.CSV
                     Case GlobalDefine.OutputView.V001
 
                         If outputStyle = GlobalDefine.OutputStyle.S005 Then
-                            sb.Append(marketIndicator.APMD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
+                            sb.Append(marketIndicator.APMD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
                         Else
                             sb.Append(marketIndicator.APMD(index, marketPriceMap, GlobalDefine.OutputStyle.S001).ToString())
                         End If
@@ -957,25 +957,25 @@ Namespace Library.CSV
                     Case Else
 
                         If outputStyle = GlobalDefine.OutputStyle.S005 Then
-                            sb.Append(marketIndicator.APMD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
+                            sb.Append(marketIndicator.APMD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
                         Else
                             sb.Append(marketIndicator.APMD(index, marketPriceMap, GlobalDefine.OutputStyle.S001).ToString())
                         End If
                         sb.Append(delimiter)
                         If outputStyle = GlobalDefine.OutputStyle.S005 Then
-                            sb.Append(marketIndicator.VAR_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
+                            sb.Append(marketIndicator.VAR_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
                         Else
                             sb.Append(marketIndicator.VAR(index, marketPriceMap, GlobalDefine.OutputStyle.S001).ToString())
                         End If
                         sb.Append(delimiter)
                         If outputStyle = GlobalDefine.OutputStyle.S005 Then
-                            sb.Append(marketIndicator.AD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
+                            sb.Append(marketIndicator.AD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
                         Else
                             sb.Append(marketIndicator.AD(index, marketPriceMap, GlobalDefine.OutputStyle.S001).ToString())
                         End If
                         sb.Append(delimiter)
                         If outputStyle = GlobalDefine.OutputStyle.S005 Then
-                            sb.Append(marketIndicator.MSD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("N" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
+                            sb.Append(marketIndicator.MSD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True).ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString))
                         Else
                             sb.Append(marketIndicator.MSD(index, marketPriceMap, GlobalDefine.OutputStyle.S001).ToString())
                         End If
