@@ -63,7 +63,7 @@ Namespace Library.Debug
                         If (ID IsNot Nothing And LineID IsNot Nothing) Then
                             writer.WriteLine("[" & StartString & " EXCEPTION] Id: " & ID.Substring(0, ID.Length - 1) & "-" & LineID & "}")
                         End If
-                        If message IsNot "" Then
+                        If Not String.IsNullOrEmpty(message) Then
                             writer.WriteLine("[" & StartString & " EXCEPTION] Message: " & message)
                         End If
                         Dim applicationStack = New StackTrace(New StackFrame(2, True))
@@ -99,8 +99,9 @@ Namespace Library.Debug
                     Dim sizeLimit As Integer = Load(GetRegistryPath(callingAssembly), RegistryValue.ApplicationLogSizeLimit)
                     Dim logFile As ArrayList = New ArrayList
                     Dim fileReader As IO.StreamReader = New IO.StreamReader(logPath)
-                    While fileReader.Peek <> -1 And logFile.Count < MaxLinesToRead
+                    While fileReader.Peek <> -1
                         logFile.Add(fileReader.ReadLine)
+                        If logFile.Count >= 2 * CInt(MaxLinesToRead) Then logFile.RemoveRange(0, CInt(MaxLinesToRead))
                     End While
                     fileReader.Close()
 
