@@ -32,6 +32,10 @@ Namespace Library.Internalization
                     ' Both "." and "," become the current culture's decimal mark, so "3.5" and
                     ' "3,5" each parse as 3.5. If parsing fails, value stays 0 and the result is
                     ' ignored.
+                    If doubleString.Contains(".") AndAlso doubleString.Contains(",") Then
+                        doubleString = doubleString.Replace(If(doubleString.LastIndexOf("."c) > doubleString.LastIndexOf(","c), ",", "."), "")
+                    End If
+
                     Double.TryParse(Replace(Replace(doubleString, ".", separator, 1, -1), ",", separator, 1, -1), value)
 
                 End If
