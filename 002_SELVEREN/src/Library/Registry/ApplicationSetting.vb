@@ -984,6 +984,8 @@ Public Module ApplicationSetting
         Catch ex As Exception
             Debug.ApplicationLog.WriteException(ex, ID, "477")
             Return Nothing
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
         End Try
 
     End Function
@@ -995,7 +997,7 @@ Public Module ApplicationSetting
     ''' </summary>
     Public Function WriteRegistryString(ByVal path As String, ByVal value As String, ByVal newSetting As String) As Boolean
 
-        Dim subKey As Microsoft.Win32.RegistryKey
+        Dim subKey As Microsoft.Win32.RegistryKey = Nothing
         Try
             If Not RegistryPathExists(path) Then
                 If Not CreateRegistryPath(path) Then
@@ -1008,6 +1010,8 @@ Public Module ApplicationSetting
         Catch ex As Exception
             Debug.ApplicationLog.WriteException(ex, ID, "502")
             Return False
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
         End Try
 
     End Function
@@ -1035,13 +1039,15 @@ Public Module ApplicationSetting
         Catch ex As Exception
             Debug.ApplicationLog.WriteException(ex, ID, "524")
             Return Nothing
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
         End Try
 
     End Function
 
     Public Function WriteOldRegistryLocationString(ByVal key As String, ByVal val As String, Optional ByVal path As String = "") As Boolean
 
-        Dim subKey As Microsoft.Win32.RegistryKey
+        Dim subKey As Microsoft.Win32.RegistryKey = Nothing
 
         Try
             If Not RegistryPathExists(path) Then
@@ -1055,6 +1061,8 @@ Public Module ApplicationSetting
         Catch ex As Exception
             Debug.ApplicationLog.WriteException(ex, ID, "546")
             Return False
+        Finally
+            If subKey IsNot Nothing Then subKey.Close()
         End Try
 
     End Function
@@ -1074,7 +1082,8 @@ Public Module ApplicationSetting
             'Set focus to the root
             subKey = My.Computer.Registry.CurrentUser.OpenSubKey("", True)
             If subKey IsNot Nothing Then
-                subKey.CreateSubKey(path)
+                Dim createdKey As Microsoft.Win32.RegistryKey = subKey.CreateSubKey(path)
+                If createdKey IsNot Nothing Then createdKey.Close()
                 subKey.Close()
             End If
             Return True
@@ -1097,6 +1106,8 @@ Public Module ApplicationSetting
 
             'Determine if the path exists
             If subKey IsNot Nothing Then
+
+                subKey.Close()
 
                 'Set focus to the root
                 subKey = My.Computer.Registry.CurrentUser.OpenSubKey("", True)
@@ -1128,6 +1139,7 @@ Public Module ApplicationSetting
             If subKey Is Nothing Then
                 Return False
             End If
+            subKey.Close()
             Return True
         Catch ex As Exception
             Debug.ApplicationLog.WriteException(ex, ID, "604")
