@@ -68,6 +68,7 @@ Public Class ScriptTests
 
     <Theory>
     <InlineData("-outputView=11 -bogus=1", "Invalid argument: -bogus")>
+    <InlineData("-outputView=11 -outputType=csv -outputType=csv", "Duplicate argument: -outputType")>
     <InlineData("-outputType=csv", "-outputView must be specified")>
     <InlineData("-outputView=11 -outputType=csv -outputDirectory=""{0}"" -outputFilename=""kept""", "-outputFilename is specified the -overwrite argument is needed")>
     Public Sub BadArgumentIsRefusedWithItsMessage(arguments As String, message As String)

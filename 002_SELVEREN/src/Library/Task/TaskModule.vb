@@ -73,7 +73,7 @@ Public Module TaskModule
                     MessageBox.Show(statusMessage & errorMessage, "ElmeRix Task Engine", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
 
-                Exit Try
+                Return False
             End If
 
             'Validate Arguments
@@ -85,7 +85,7 @@ Public Module TaskModule
                     MessageBox.Show(statusMessage & errorMessage & warningMessage, "ElmeRix Task Engine", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
 
-                Exit Try
+                Return False
             Else
                 ' Validation alone never runs the export. Unless silent, it only shows the
                 ' resolved settings.
@@ -188,6 +188,7 @@ Public Module TaskModule
             ' Modal, so this blocks until the task form closes and the export happens inside the
             ' form. True is returned whatever the dialog result is.
             formTask.ShowDialog()
+            formTask.Dispose()
 
             Return True
         Catch ex As Exception
@@ -237,7 +238,7 @@ Public Module TaskModule
                         ' The valid list is matched against the lower-cased name, so its entries
                         ' must be lower case to match.
                         If argumentValid.Contains(argumentName.ToLower) Then
-                            If Not argumentList.ContainsKey(argumentName.ToLower) Then
+                            If Not argumentList.ContainsKey(argumentName) Then
                                 argumentList.Add(argumentName, argumentValue)
                             Else
                                 argumentWarnings.Add("Duplicate argument: " & argumentName.Trim)
