@@ -193,6 +193,7 @@ Public Class LoginForm
             Dim terms As New Form.Terms.TermsForm
             terms.StartPosition = FormStartPosition.CenterParent
             terms.ShowDialog()
+            terms.Dispose()
         Catch ex As Exception
             Library.Debug.ApplicationLog.WriteException(ex, ID, "192", Nothing, False)
         End Try
