@@ -94,6 +94,7 @@ Public Class PreferenceTests
                       Assert.Equal("", reopened.TextBox1_OutputSet.Text)
                       Assert.Equal("Kept Script", reopened.TextBox11_Script1_Name.Text)
                       reopened.Close()
+                      ApplicationSetting.Save(ApplicationSetting.RegistryPath.Application, ApplicationSetting.RegistryValue.OutputSet, "00000010")
                   End Sub)
     End Sub
 
