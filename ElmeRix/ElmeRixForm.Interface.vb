@@ -472,11 +472,10 @@ Partial Public Class ElmeRixForm
             ' The image key "ColorGrid" must match the BackImage name set below. The chart looks
             ' images up by that key.
             Dim icvColorGrid As New NamedImage("ColorGrid", Global.SELVEREN.My.Resources.Resource1.ColorGrid)
-            ' Floor and Ceiling leave whole numbers unchanged, so the axis is fixed at -11 to 11
-            ' rather than auto-scaled. That is a span of 22 units, which an interval of 2 divides
-            ' into 11 steps.
-            Me.Chart32_MCVPlot.ChartAreas("ChartArea1").AxisY.Minimum = Convert.ToDouble(Math.Floor(CDec(-11)))
-            Me.Chart32_MCVPlot.ChartAreas("ChartArea1").AxisY.Maximum = Convert.ToDouble(Math.Ceiling(CDec(11)))
+            ' The axis is fixed at -11 to 11 rather than auto-scaled. That is a span of 22 units,
+            ' which an interval of 2 divides into 11 steps.
+            Me.Chart32_MCVPlot.ChartAreas("ChartArea1").AxisY.Minimum = -11
+            Me.Chart32_MCVPlot.ChartAreas("ChartArea1").AxisY.Maximum = 11
             Me.Chart32_MCVPlot.ChartAreas("ChartArea1").AxisY.Interval = 2
             ' The image must be in the chart's Images collection before BackImage refers to it by
             ' name.
