@@ -47,17 +47,17 @@ Partial Public Class ElmeRixForm
             ' Columns 0 and 1 are fixed at 625 and 150 px. Column 2 is the only percent column, so
             ' it takes all remaining width. On a 1200 px wide panel that is 1200 - 775 = 425 px.
             With Me.TableLayoutPanel1_Dekstop.ColumnStyles
-                ' CType reads the existing style object and changes it in place. The designer must
+                ' Each .Item(n) is the existing style object, changed in place. The designer must
                 ' have defined at least three column styles here.
-                With CType(.Item(0), System.Windows.Forms.ColumnStyle)
+                With .Item(0)
                     .SizeType = SizeType.Absolute
                     .Width = 625
                 End With
-                With CType(.Item(1), System.Windows.Forms.ColumnStyle)
+                With .Item(1)
                     .SizeType = SizeType.Absolute
                     .Width = 150
                 End With
-                With CType(.Item(2), System.Windows.Forms.ColumnStyle)
+                With .Item(2)
                     .SizeType = SizeType.Percent
                     .Width = 100
                 End With
@@ -72,11 +72,11 @@ Partial Public Class ElmeRixForm
             ' A 30 px header row sits on top, and the single percent row takes all remaining
             ' height.
             With Me.TableLayoutPanel11_Sybmols.RowStyles
-                With CType(.Item(0), System.Windows.Forms.RowStyle)
+                With .Item(0)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(1), System.Windows.Forms.RowStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Height = 100
                 End With
@@ -91,19 +91,19 @@ Partial Public Class ElmeRixForm
             ' fixed 28 px column. A 400 px panel leaves 372 px, which gives about 126, 123 and 123
             ' px.
             With Me.TableLayoutPanel111_Symbol.ColumnStyles
-                With CType(.Item(0), System.Windows.Forms.ColumnStyle)
+                With .Item(0)
                     .SizeType = SizeType.Percent
                     .Width = 34
                 End With
-                With CType(.Item(1), System.Windows.Forms.ColumnStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Width = 33
                 End With
-                With CType(.Item(2), System.Windows.Forms.ColumnStyle)
+                With .Item(2)
                     .SizeType = SizeType.Percent
                     .Width = 33
                 End With
-                With CType(.Item(3), System.Windows.Forms.ColumnStyle)
+                With .Item(3)
                     .SizeType = SizeType.Absolute
                     .Width = 28
                 End With
@@ -118,11 +118,11 @@ Partial Public Class ElmeRixForm
             End With
             ' Same header-plus-fill split as the symbols panel: 30 px fixed, the rest to row 1.
             With Me.TableLayoutPanel21_PriceMap.RowStyles
-                With CType(.Item(0), System.Windows.Forms.RowStyle)
+                With .Item(0)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(1), System.Windows.Forms.RowStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Height = 100
                 End With
@@ -139,19 +139,19 @@ Partial Public Class ElmeRixForm
             ' high panel leaves 570 px, which gives 313.5 and 256.5 px. The panel needs at least
             ' four row styles.
             With Me.TableLayoutPanel31_Playbook.RowStyles
-                With CType(.Item(0), System.Windows.Forms.RowStyle)
+                With .Item(0)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(1), System.Windows.Forms.RowStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Height = 55
                 End With
-                With CType(.Item(2), System.Windows.Forms.RowStyle)
+                With .Item(2)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(3), System.Windows.Forms.RowStyle)
+                With .Item(3)
                     .SizeType = SizeType.Percent
                     .Height = 45
                 End With
@@ -164,7 +164,7 @@ Partial Public Class ElmeRixForm
             End With
             ' A single 100 percent column, so the one column spans the full width.
             With Me.TableLayoutPanel311_Playbook.ColumnStyles
-                With CType(.Item(0), System.Windows.Forms.ColumnStyle)
+                With .Item(0)
                     .SizeType = SizeType.Percent
                     .Width = 100
                 End With
@@ -183,11 +183,11 @@ Partial Public Class ElmeRixForm
             End With
             ' Two equal halves. Both values must stay equal to keep the columns the same width.
             With Me.TableLayoutPanel313_Playbook.ColumnStyles
-                With CType(.Item(0), System.Windows.Forms.ColumnStyle)
+                With .Item(0)
                     .SizeType = SizeType.Percent
                     .Width = 50
                 End With
-                With CType(.Item(1), System.Windows.Forms.ColumnStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Width = 50
                 End With
@@ -204,19 +204,19 @@ Partial Public Class ElmeRixForm
             ' Same four-row layout as the playbook panel: two 30 px headers, and the remainder
             ' split 55:45.
             With Me.TableLayoutPanel32_TechnicalOutlook.RowStyles
-                With CType(.Item(0), System.Windows.Forms.RowStyle)
+                With .Item(0)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(1), System.Windows.Forms.RowStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Height = 55
                 End With
-                With CType(.Item(2), System.Windows.Forms.RowStyle)
+                With .Item(2)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(3), System.Windows.Forms.RowStyle)
+                With .Item(3)
                     .SizeType = SizeType.Percent
                     .Height = 45
                 End With
@@ -242,15 +242,15 @@ Partial Public Class ElmeRixForm
             ' Percent values 25, 25 and 50 add up to 100. The third column is always twice as wide
             ' as either of the first two.
             With Me.TableLayoutPanel324_TechnicalOutlook.ColumnStyles
-                With CType(.Item(0), System.Windows.Forms.ColumnStyle)
+                With .Item(0)
                     .SizeType = SizeType.Percent
                     .Width = 25
                 End With
-                With CType(.Item(1), System.Windows.Forms.ColumnStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Width = 25
                 End With
-                With CType(.Item(2), System.Windows.Forms.ColumnStyle)
+                With .Item(2)
                     .SizeType = SizeType.Percent
                     .Width = 50
                 End With
@@ -273,19 +273,19 @@ Partial Public Class ElmeRixForm
             ' Same four-row layout as the playbook and technical outlook panels. Keep the three in
             ' step if the headers should line up across panels.
             With Me.TableLayoutPanel33_MarketState.RowStyles
-                With CType(.Item(0), System.Windows.Forms.RowStyle)
+                With .Item(0)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(1), System.Windows.Forms.RowStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Height = 55
                 End With
-                With CType(.Item(2), System.Windows.Forms.RowStyle)
+                With .Item(2)
                     .SizeType = SizeType.Absolute
                     .Height = 30
                 End With
-                With CType(.Item(3), System.Windows.Forms.RowStyle)
+                With .Item(3)
                     .SizeType = SizeType.Percent
                     .Height = 45
                 End With
@@ -306,11 +306,11 @@ Partial Public Class ElmeRixForm
             ' Column 1 stays at 195 px at every window size. Column 0, the only percent column,
             ' absorbs all resizing. If the panel is narrower than 195 px, column 0 gets no width.
             With Me.TableLayoutPanel332_MarketState.ColumnStyles
-                With CType(.Item(0), System.Windows.Forms.ColumnStyle)
+                With .Item(0)
                     .SizeType = SizeType.Percent
                     .Width = 100
                 End With
-                With CType(.Item(1), System.Windows.Forms.ColumnStyle)
+                With .Item(1)
                     .SizeType = SizeType.Absolute
                     .Width = 195
                 End With
@@ -330,11 +330,11 @@ Partial Public Class ElmeRixForm
             End With
             ' Two equal halves, as in the playbook sub-panel.
             With Me.TableLayoutPanel334_MarketState.ColumnStyles
-                With CType(.Item(0), System.Windows.Forms.ColumnStyle)
+                With .Item(0)
                     .SizeType = SizeType.Percent
                     .Width = 50
                 End With
-                With CType(.Item(1), System.Windows.Forms.ColumnStyle)
+                With .Item(1)
                     .SizeType = SizeType.Percent
                     .Width = 50
                 End With
