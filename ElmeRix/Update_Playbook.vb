@@ -37,7 +37,7 @@ Module Update_Playbook
 
             ' The MSB code is the state code followed by the R-level code, for example "353", or
             ' "27X" when the R level could not be placed; such a code has no pictures below.
-            _msb = CStr(ApplicationDefine.MarketIndicator.MSB(_index, ApplicationDefine.MarketPriceMap, GlobalDefine.OutputStyle.Desktop))
+            _msb = ApplicationDefine.MarketIndicator.MSB(_index, ApplicationDefine.MarketPriceMap, GlobalDefine.OutputStyle.Desktop)
             ElmeRixForm.Label40_MSB.Text = _msb
 
             ' Resource2 holds MSB_<code> for every code, _O and _H only for R levels 1 to 9, and
