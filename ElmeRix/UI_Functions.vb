@@ -74,7 +74,6 @@ Module UI_Functions
         End Try
     End Sub
 
-    'Usage:     Actvitity 8
     'Purpose:   To make the form user interface parts look blank by making the parts not available for the time being.
     Public Sub HideEmptyUserInterfaceParts()
         Try
@@ -86,7 +85,6 @@ Module UI_Functions
         End Try
     End Sub
 
-    'Usage:     Actvitity 8
     'Purpose:   To make the form user interface parts visible.
     Public Sub ShowUserInterfaceParts()
         Try
@@ -122,13 +120,11 @@ Module UI_Functions
     'Purpose:   To Check for Price Map Availability
     Public Function HasPriceMap(selectedDate As String, selectedSymbol As String) As Boolean
         Dim msg As String = ""
-        Dim result As Boolean = False
         Dim index As Integer
         Try
             ' Any exception from the lookup is logged and reported as no price map.
             index = ApplicationDefine.MarketIndicator.FindIndex(selectedDate, selectedSymbol)
-            result = ApplicationDefine.MarketIndicator.PmapStatus(index)
-            Return result
+            Return ApplicationDefine.MarketIndicator.PmapStatus(index)
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID)
             Return False
