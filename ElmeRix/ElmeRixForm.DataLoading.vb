@@ -246,7 +246,7 @@ Partial Public Class ElmeRixForm
                         ApplicationSetting.Save(ApplicationSetting.RegistryPath.CurrentUser, ApplicationSetting.RegistryValue.Connection_Password, loginForm.Password)
                     End If
                     If loginForm.InvalidSetID Then
-                        MarketIndicator.SetID = "00000010"
+                        MarketIndicator.SetID = GlobalDefine.DefaultOutputSet
                     Else
                         MarketIndicator.SetID = SetID
                     End If

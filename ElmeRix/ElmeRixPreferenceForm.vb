@@ -197,7 +197,7 @@ Partial Public Class ElmeRixPreferenceForm
             ' This is the placeholder for a blank box. Its leading "0" makes Load show it as blank
             ' again, so _originalOutputSet is "" on the next load and an unchanged blank box does
             ' not set RefreshData.
-            If ApplicationSetting.Save(ApplicationSetting.RegistryPath.Application, ApplicationSetting.RegistryValue.OutputSet, "00000010") = False Then
+            If ApplicationSetting.Save(ApplicationSetting.RegistryPath.Application, ApplicationSetting.RegistryValue.OutputSet, GlobalDefine.DefaultOutputSet) = False Then
                 ApplicationLog.WriteMessage("ElmeRixPreferenceForm: Could not save OutputSet registry value.", ApplicationLog.LogEntryType.Information, False)
             End If
         End If

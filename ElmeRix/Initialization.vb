@@ -160,7 +160,7 @@ Module Initialization
             ' stored.
             If Not ApplicationSetting.Save(ApplicationSetting.RegistryPath.Preferences,
                                            ApplicationSetting.RegistryValue.DefaultOutputSet,
-                                           "00000010") Then
+                                           GlobalDefine.DefaultOutputSet) Then
                 ApplicationLog.WriteMessage("ElmeRixPreferenceForm: Could not save OutputSet registry value.", ApplicationLog.LogEntryType.ErrorMessage, False)
             End If
         End If
