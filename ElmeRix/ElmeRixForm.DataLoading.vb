@@ -179,13 +179,13 @@ Partial Public Class ElmeRixForm
         ApplicationLog.WriteMessage("Set 2 Indicator File: " & DataPath & "\" & IndicatorCsvFile, ApplicationLog.LogEntryType.Note)
         ApplicationLog.WriteMessage("Set 2 Pmap File: " & DataPath & "\" & PMapCsvFile, ApplicationLog.LogEntryType.Note)
 
-        If System.IO.File.Exists(IO.Path.Combine("Data", "Indicator.csv")) And System.IO.File.Exists(IO.Path.Combine("Data", "Pmap.csv")) Then
+        If System.IO.File.Exists(IO.Path.Combine("Data", GlobalDefine.LocalIndicatorFilename)) And System.IO.File.Exists(IO.Path.Combine("Data", GlobalDefine.LocalPriceMapFilename)) Then
             ApplicationLog.WriteMessage("Loading local data files in: .\Data", ApplicationLog.LogEntryType.Note)
             StatusStrip1_Status.Text = "Loading local data files in: .\Data"
             LocalDataFiles = True
             DataPath = "Data"
-            IndicatorTmpFile = "Indicator.csv"
-            PmapTmpFile = "Pmap.csv"
+            IndicatorTmpFile = GlobalDefine.LocalIndicatorFilename
+            PmapTmpFile = GlobalDefine.LocalPriceMapFilename
         ElseIf System.IO.File.Exists(IO.Path.Combine(DataPath, IndicatorCsvFile)) And System.IO.File.Exists(IO.Path.Combine(DataPath, PMapCsvFile)) Then
             ApplicationLog.WriteMessage("Loading local data files in: " & DataPath, ApplicationLog.LogEntryType.Note)
             StatusStrip1_Status.Text = "Loading local data files in: " & DataPath
