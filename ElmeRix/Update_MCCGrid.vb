@@ -82,7 +82,7 @@ Module Update_MCCGrid
         Catch ex As Exception
             ' Errors are only logged and the caller is not told. Cells written before the failure
             ' keep their new values. The GUID and code 904 tag this site in the log.
-            Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "904", Nothing, False)
+            Library.Debug.ApplicationLog.WriteException(ex, ID, "904", Nothing, False)
         End Try
     End Sub
 End Module

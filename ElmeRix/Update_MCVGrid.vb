@@ -52,7 +52,7 @@ Module Update_MCVGrid
         Catch ex As Exception
             ' Logged under code 941. A failure can leave some rows updated and others showing
             ' older values.
-            Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "941", Nothing, False)
+            Library.Debug.ApplicationLog.WriteException(ex, ID, "941", Nothing, False)
         End Try
     End Sub
 End Module

@@ -20,7 +20,7 @@ Module Update_MCVPlot
             End If
 
         Catch ex As Exception
-            Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "938", Nothing, False)
+            Library.Debug.ApplicationLog.WriteException(ex, ID, "938", Nothing, False)
         End Try
     End Sub
 End Module

@@ -54,7 +54,7 @@ Module Update_MarketGrid
         Catch ex As Exception
             ' The error is logged and swallowed. PopulateMarketGrid and ColorMarketGrid still
             ' run against whatever columns remain.
-            Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "975", Nothing, False)
+            Library.Debug.ApplicationLog.WriteException(ex, ID, "975", Nothing, False)
         End Try
     End Sub
     ''' <summary>
@@ -313,7 +313,7 @@ Module Update_MarketGrid
         Catch ex As Exception
             ' If the matching loop fails, the slots matched so far are kept. The rows below
             ' are still built, and unmatched slots show "N/A".
-            Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "1173", Nothing, False)
+            Library.Debug.ApplicationLog.WriteException(ex, ID, "1173", Nothing, False)
         End Try
         ' Move the filled slots to the front of Symbols in grid order, so the colouring pass
         ' reads them in the same order as the cells.
@@ -423,7 +423,7 @@ Module Update_MarketGrid
             End With
 
         Catch ex As Exception
-            Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "1259", Nothing, False)
+            Library.Debug.ApplicationLog.WriteException(ex, ID, "1259", Nothing, False)
         Finally
             ' Slot 0 is restored only after all 49 tooltips are set, because unfilled cells
             ' asked for contract 0 while it still held the "N/A" placeholder and an empty
@@ -816,7 +816,7 @@ Module Update_MarketGrid
             ' The error is logged and swallowed. Cells styled so far keep their styles, the
             ' rest keep the Gainsboro default, and the public UpdateMarketGrid still resizes
             ' the rows.
-            Library.Debug.ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "1578", Nothing, False)
+            Library.Debug.ApplicationLog.WriteException(ex, ID, "1578", Nothing, False)
         End Try
 
     End Sub

@@ -164,7 +164,7 @@ Module Update_PriceMap
             End If
 
         Catch ex As Exception
-            ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "1693", Nothing, False)
+            ApplicationLog.WriteException(ex, ID, "1693", Nothing, False)
         End Try
 
     End Sub
@@ -184,7 +184,7 @@ Module Update_PriceMap
             End With
 
         Catch ex As Exception
-            ApplicationLog.WriteException(ex, "{3F726B5A-034A-4234-9024-16B06436CCF9}", "1707", Nothing, False)
+            ApplicationLog.WriteException(ex, ID, "1707", Nothing, False)
         End Try
 
     End Sub
