@@ -329,13 +329,13 @@ Partial Public Class ElmeRixPreferenceForm
             ' Reset only rewrites the three controls on this tab. Nothing reaches the registry
             ' until Save, and Cancel discards the reset values.
             If MessageBox.Show("Do you want to reset script settings?", "Reset Script", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                TextBox11_Script1_Name.Text = "Generate XML Integration File"
-                ' The string "False" converts implicitly to False. The change also fires the
-                ' CheckedChanged handler, which restores the plain tab caption.
-                CheckBox11_Script1_Refresh.Checked = "False"
+                TextBox11_Script1_Name.Text = ApplicationSetting.Script1NameRegistryValueDefault
+                ' The default is the string "False", which converts implicitly to False. The change
+                ' also fires the CheckedChanged handler, which restores the plain tab caption.
+                CheckBox11_Script1_Refresh.Checked = ApplicationSetting.Script1RefreshRegistryValueDefault
                 ' The argument text is stored as typed. The %JSDIR% token is not expanded by this
                 ' form.
-                TextBox12_Script1_Arguments.Text = "-outputView=11 -dateRange=1 -outputType=xml -outputDirectory=""%JSDIR%"" -outputFilename=""JSData"" -overwrite -indent"
+                TextBox12_Script1_Arguments.Text = ApplicationSetting.Script1ArgumentsRegistryValueDefault
             End If
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "347", Nothing, False)
@@ -384,9 +384,9 @@ Partial Public Class ElmeRixPreferenceForm
     Private Sub PictureBox20_Script2_Reset_Click(sender As Object, e As EventArgs) Handles PictureBox20_Script2_Reset.Click
         Try
             If MessageBox.Show("Do you want to reset script settings?", "Reset Script", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                TextBox21_Script2_Name.Text = "Generate Excel Integration File"
-                CheckBox21_Script2_Refresh.Checked = "False"
-                TextBox22_Script2_Arguments.Text = "-outputView=11 -outputType=excel -outputDirectory=""%JSDIR%"" -outputFilename=""JSData"" -overwrite"
+                TextBox21_Script2_Name.Text = ApplicationSetting.Script2NameRegistryValueDefault
+                CheckBox21_Script2_Refresh.Checked = ApplicationSetting.Script2RefreshRegistryValueDefault
+                TextBox22_Script2_Arguments.Text = ApplicationSetting.Script2ArgumentsRegistryValueDefault
             End If
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "405", Nothing, False)
@@ -424,9 +424,9 @@ Partial Public Class ElmeRixPreferenceForm
     Private Sub PictureBox30_Script3_Reset_Click(sender As Object, e As EventArgs) Handles PictureBox30_Script3_Reset.Click
         Try
             If MessageBox.Show("Do you want to reset script settings?", "Reset Script", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                TextBox31_Script3_Name.Text = "Generate CQG Integration File"
-                CheckBox31_Script3_Refresh.Checked = "False"
-                TextBox32_Script3_Arguments.Text = "-outputView=31 -outputType=excel -outputDirectory=""%JSDIR%"" -outputFilename=""JSD"" -outputExcelSheet=""Sheet1"" -overwrite"
+                TextBox31_Script3_Name.Text = ApplicationSetting.Script3NameRegistryValueDefault
+                CheckBox31_Script3_Refresh.Checked = ApplicationSetting.Script3RefreshRegistryValueDefault
+                TextBox32_Script3_Arguments.Text = ApplicationSetting.Script3ArgumentsRegistryValueDefault
             End If
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "405", Nothing, False)
@@ -464,9 +464,9 @@ Partial Public Class ElmeRixPreferenceForm
     Private Sub PictureBox40_Script4_Reset_Click(sender As Object, e As EventArgs) Handles PictureBox40_Script4_Reset.Click
         Try
             If MessageBox.Show("Do you want to reset script settings?", "Reset Script", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                TextBox41_Script4_Name.Text = "Generate TT Integration File"
-                CheckBox41_Script4_Refresh.Checked = "False"
-                TextBox42_Script4_Arguments.Text = "-outputView=21 -outputType=excel -outputDirectory=""%JSDIR%"" -outputFilename=""JSData_TT"" -outputExcelSheet=""Sheet1"" -overwrite"
+                TextBox41_Script4_Name.Text = ApplicationSetting.Script4NameRegistryValueDefault
+                CheckBox41_Script4_Refresh.Checked = ApplicationSetting.Script4RefreshRegistryValueDefault
+                TextBox42_Script4_Arguments.Text = ApplicationSetting.Script4ArgumentsRegistryValueDefault
             End If
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "521", Nothing, False)
@@ -504,11 +504,11 @@ Partial Public Class ElmeRixPreferenceForm
     Private Sub PictureBox50_Script5_Reset_Click(sender As Object, e As EventArgs) Handles PictureBox50_Script5_Reset.Click
         Try
             If MessageBox.Show("Do you want to reset script settings?", "Reset Script", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                TextBox51_Script5_Name.Text = "Generate SC Integration File"
-                CheckBox51_Script5_Refresh.Checked = "False"
+                TextBox51_Script5_Name.Text = ApplicationSetting.Script5NameRegistryValueDefault
+                CheckBox51_Script5_Refresh.Checked = ApplicationSetting.Script5RefreshRegistryValueDefault
                 ' Unlike the other defaults, this script writes to a fixed directory instead of
                 ' the %JSDIR% token.
-                TextBox52_Script5_Arguments.Text = "-outputView=11 -dateRange=3 -outputType=xml -outputFilename=""js_data"" -outputDirectory=""C:\SierraChart\Data"" -overwrite -indent"
+                TextBox52_Script5_Arguments.Text = ApplicationSetting.Script5ArgumentsRegistryValueDefault
             End If
         Catch ex As Exception
             ApplicationLog.WriteException(ex, ID, "579", Nothing, False)
