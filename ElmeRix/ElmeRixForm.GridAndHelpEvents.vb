@@ -22,22 +22,22 @@ Partial Public Class ElmeRixForm
     Private Sub DataGrid10_Futures_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles DataGrid10_Futures.CellPainting
 
         Dim _apmd As Integer = -1
-        Dim _apmd_state As Integer = -1
+        Dim _stateRow As Integer = -1
         Dim _msb As Integer = -1
         ' This brush takes the cell's own back colour, so the fill below keeps the style's
         ' background. It is released in the Finally block.
-        Dim _apmd_color As SolidBrush = New SolidBrush(e.CellStyle.BackColor)
+        Dim _backBrush As SolidBrush = New SolidBrush(e.CellStyle.BackColor)
         Dim _font = New Font("Arial", 7, FontStyle.Bold)
         Dim _text_color As SolidBrush = New SolidBrush(Color.Black)
 
         _msb = -1
-        _apmd_state = -1
+        _stateRow = -1
         _apmd = -1
 
         Try
 
             ' Indicator values are computed only when the setting is on and the cell is not "N/A".
-            ' Otherwise _text_color stays black and _apmd_state and _msb stay -1.
+            ' Otherwise _text_color stays black and _stateRow and _msb stay -1.
             If ApplicationDefine.ShowGridIndicatorsSetting = True Then
                 If e.Value Is Nothing OrElse e.Value.ToString = "N/A" Then
                 Else
@@ -48,8 +48,8 @@ Partial Public Class ElmeRixForm
                     StatusStrip1_Status.Text = "Processing. Please Wait..."
                     Application.DoEvents()
 
-                    ' The MSB_Row result goes into _apmd_state and drives the type and tab labels.
-                    _apmd_state = ApplicationDefine.MarketIndicator.MSB_Row(e.RowIndex, e.ColumnIndex, ComboBox10_Futures_Date.SelectedIndex, GlobalDefine.OutputStyle.TradeStationExcel)
+                    ' The MSB_Row result goes into _stateRow and drives the type and tab labels.
+                    _stateRow = ApplicationDefine.MarketIndicator.MSB_Row(e.RowIndex, e.ColumnIndex, ComboBox10_Futures_Date.SelectedIndex, GlobalDefine.OutputStyle.TradeStationExcel)
                     ' MSB_Column also reads the price map; its result picks the text colour and
                     ' decides whether a summary is drawn.
                     _msb = ApplicationDefine.MarketIndicator.MSB_Column(e.RowIndex, e.ColumnIndex, ComboBox10_Futures_Date.SelectedIndex, ApplicationDefine.MarketPriceMap, GlobalDefine.OutputStyle.TradeStationExcel)
@@ -133,7 +133,7 @@ Partial Public Class ElmeRixForm
             If e IsNot Nothing Then
                 ' Cells with no value are filled Gainsboro and get no borders or indicator text.
                 If e.Value IsNot Nothing Then
-                    e.Graphics.FillRectangle(_apmd_color, e.CellBounds)
+                    e.Graphics.FillRectangle(_backBrush, e.CellBounds)
 
                     ' Each cell draws only its own bottom and right borders. The top edge of row 0
                     ' and the left edge of column 0 therefore need their own lines; other cells
@@ -161,15 +161,15 @@ Partial Public Class ElmeRixForm
                                     ' The state type goes near the top of the cell (Top + 8) and
                                     ' the second label near the bottom (Bottom - 18), both 4
                                     ' pixels in from the left.
-                                    e.Graphics.DrawString(ApplicationDefine.MarketIndicator.MSB_Type(_apmd_state, GlobalDefine.OutputStyle.TradeStationExcel).ToUpper, _font, _text_color, e.CellBounds.Left + 4.0F, e.CellBounds.Top + 8.0F, StringFormat.GenericDefault)
+                                    e.Graphics.DrawString(ApplicationDefine.MarketIndicator.MSB_Type(_stateRow, GlobalDefine.OutputStyle.TradeStationExcel).ToUpper, _font, _text_color, e.CellBounds.Left + 4.0F, e.CellBounds.Top + 8.0F, StringFormat.GenericDefault)
 
                                     ' APMD is looked up only for the APMD indicator and shown in
                                     ' place of the tab label.
                                     _apmd = ApplicationDefine.MarketIndicator.APMD(e.RowIndex, e.ColumnIndex, ComboBox10_Futures_Date.SelectedIndex, ApplicationDefine.MarketPriceMap, GlobalDefine.OutputStyle.TradeStationExcel)
                                     e.Graphics.DrawString(ApplicationDefine.MarketIndicator.APMD_Type(_apmd, GlobalDefine.OutputStyle.TradeStationExcel).ToUpper, _font, _text_color, e.CellBounds.Left + 4.0F, e.CellBounds.Bottom - 18, StringFormat.GenericDefault)
                                 Case Else
-                                    e.Graphics.DrawString(ApplicationDefine.MarketIndicator.MSB_Type(_apmd_state, GlobalDefine.OutputStyle.TradeStationExcel).ToUpper, _font, _text_color, e.CellBounds.Left + 4.0F, e.CellBounds.Top + 8.0F, StringFormat.GenericDefault)
-                                    e.Graphics.DrawString(ApplicationDefine.MarketIndicator.MSB_Tab(_apmd_state, GlobalDefine.OutputStyle.TradeStationExcel).ToUpper, _font, _text_color, e.CellBounds.Left + 4.0F, e.CellBounds.Bottom - 18, StringFormat.GenericDefault)
+                                    e.Graphics.DrawString(ApplicationDefine.MarketIndicator.MSB_Type(_stateRow, GlobalDefine.OutputStyle.TradeStationExcel).ToUpper, _font, _text_color, e.CellBounds.Left + 4.0F, e.CellBounds.Top + 8.0F, StringFormat.GenericDefault)
+                                    e.Graphics.DrawString(ApplicationDefine.MarketIndicator.MSB_Tab(_stateRow, GlobalDefine.OutputStyle.TradeStationExcel).ToUpper, _font, _text_color, e.CellBounds.Left + 4.0F, e.CellBounds.Bottom - 18, StringFormat.GenericDefault)
                                     ' The summary appears only when MSB_Column gave a positive
                                     ' code. It sits 34 pixels left of the right edge on the bottom
                                     ' line.
@@ -195,7 +195,7 @@ Partial Public Class ElmeRixForm
             ' Any error while painting is swallowed, and this block still restores the cursor and
             ' status text. If the error comes before e.Handled is set, the grid paints the cell
             ' itself.
-            _apmd_color.Dispose()
+            _backBrush.Dispose()
             _text_color.Dispose()
             _font.Dispose()
             Me.Cursor = Cursors.Default
@@ -338,7 +338,7 @@ Partial Public Class ElmeRixForm
     'Arguments:   sender,e  
     'Return Value: - 
     'Modified:     
-    Private Sub PictureBox31_Help_Playbook_Click(sender As Object, e As EventArgs) Handles PictureBox31_Help_MarketStrategy.Click
+    Private Sub PictureBox31_Help_MarketStrategy_Click(sender As Object, e As EventArgs) Handles PictureBox31_Help_MarketStrategy.Click
         Try
             Help.ShowHelp(Me, "ElmeRix.chm", HelpNavigator.Topic, "MARKETSTRATEGYTAB.htm")
         Catch ex As Exception
@@ -352,7 +352,7 @@ Partial Public Class ElmeRixForm
     'Arguments:   sender,e  
     'Return Value: - 
     'Modified:     
-    Private Sub PictureBox32_Help_TechnicalOutlook_Click(sender As Object, e As EventArgs) Handles PictureBox32_Help_MarketStructure.Click
+    Private Sub PictureBox32_Help_MarketStructure_Click(sender As Object, e As EventArgs) Handles PictureBox32_Help_MarketStructure.Click
         Try
             Help.ShowHelp(Me, "ElmeRix.chm", HelpNavigator.Topic, "MARKETSTRUCTURETAB.htm")
         Catch ex As Exception
@@ -394,7 +394,7 @@ Partial Public Class ElmeRixForm
     'Arguments:   sender,e  
     'Return Value: - 
     'Modified:     
-    Private Sub PictureBox33_Help_MarketStat_Click(sender As Object, e As EventArgs) Handles PictureBox33_Help_MarketState.Click
+    Private Sub PictureBox33_Help_MarketState_Click(sender As Object, e As EventArgs) Handles PictureBox33_Help_MarketState.Click
         Try
             Help.ShowHelp(Me, "ElmeRix.chm", HelpNavigator.Topic, "MARKETSTATETAB.htm")
         Catch ex As Exception
@@ -465,7 +465,7 @@ Partial Public Class ElmeRixForm
     'Arguments:   sender,e  
     'Return Value: - 
     'Modified:     
-    Private Sub PictureBox32_Help_MarketStructure_Click(sender As Object, e As EventArgs) Handles PictureBox32_Help_PriceMapStructure.Click
+    Private Sub PictureBox32_Help_PriceMapStructure_Click(sender As Object, e As EventArgs) Handles PictureBox32_Help_PriceMapStructure.Click
         Try
             Help.ShowHelp(Me, "ElmeRix.chm", HelpNavigator.Topic, "MarketStructureBiasMSB.htm")
         Catch ex As Exception
