@@ -323,9 +323,9 @@ Namespace Library.JSON
             writer.WritePropertyName("BackColor")
             writer.WriteValue(Utilities.Utilities.GetHexFromColor(marketIndicator.MCS_BackColor(marketIndicator.MCS(index, GlobalDefine.OutputStyle.S001), outputStyle)))
             writer.WritePropertyName("Content")
-            ' CStr turns the MSB result into a string for Content. The value is computed with
+            ' The MSB result goes into Content as it is. The value is computed with
             ' style S001 whatever outputStyle is; only the color lookups take outputStyle.
-            writer.WriteValue(CStr(marketIndicator.MSB(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
+            writer.WriteValue(marketIndicator.MSB(index, marketPriceMap, GlobalDefine.OutputStyle.S001))
             writer.WriteEndObject()
             writer.WriteEndArray()
             ' After the array is closed, this closes the Values object and the next line closes
