@@ -258,7 +258,7 @@ Namespace Data.Indicator
          If _listDate Is Nothing Then
             Return 0
          Else
-            Return CInt(_listDate.Length)
+            Return _listDate.Length
          End If
 
       End Function
@@ -597,7 +597,7 @@ Namespace Data.Indicator
             Else
                ' Split does no trimming, and matching is exact and case-sensitive, so "A, B" holds
                ' " B". An empty symbolShow yields {""} and shows only empty symbols.
-               lstShow = symbolShow.Split(CChar(","))
+               lstShow = symbolShow.Split(","c)
                If lstShow.Contains(symbol) Then
                   showSymbol = True
                Else
@@ -608,7 +608,7 @@ Namespace Data.Indicator
             If symbolHide Is Nothing Then
                'nop
             Else
-               lstHide = symbolHide.Split(CChar(","))
+               lstHide = symbolHide.Split(","c)
                If lstHide.Contains(symbol) Then
                   showSymbol = False
                Else
