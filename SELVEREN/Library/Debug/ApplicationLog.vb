@@ -9,7 +9,7 @@ Namespace Library.Debug
 #End Region
 
 #Region "Constants"
-        Private Const MaxLinesToRead = "100000"
+        Private Const MaxLinesToRead As Integer = 100000
 #End Region
 
 #Region "Public Sub"
@@ -101,7 +101,7 @@ Namespace Library.Debug
                     Dim fileReader As IO.StreamReader = New IO.StreamReader(logPath)
                     While fileReader.Peek <> -1
                         logFile.Add(fileReader.ReadLine)
-                        If logFile.Count >= 2 * CInt(MaxLinesToRead) Then logFile.RemoveRange(0, CInt(MaxLinesToRead))
+                        If logFile.Count >= 2 * MaxLinesToRead Then logFile.RemoveRange(0, MaxLinesToRead)
                     End While
                     fileReader.Close()
 
