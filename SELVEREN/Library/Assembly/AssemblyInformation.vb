@@ -174,14 +174,14 @@ Namespace Library.Assembly
         Private Sub Initialize()
             ' This is the assembly's simple name from its identity, not an assembly title
             ' attribute.
-            _assemblyTitle = _assemblyObject.GetName.Name.ToString
+            _assemblyTitle = _assemblyObject.GetName.Name
             ' These fields come from the Win32 version resource of the file at Location, so the
             ' assembly must have been loaded from a file.
-            _assemblyDescription = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).Comments.ToString
-            _assemblyCompany = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).CompanyName.ToString
-            _assemblyProduct = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).ProductName.ToString
-            _assemblyCopyright = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).LegalCopyright.ToString
-            _assemblyTrademark = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).LegalTrademarks.ToString
+            _assemblyDescription = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).Comments.ToString
+            _assemblyCompany = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).CompanyName.ToString
+            _assemblyProduct = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).ProductName.ToString
+            _assemblyCopyright = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).LegalCopyright.ToString
+            _assemblyTrademark = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).LegalTrademarks.ToString
 
             ' The assembly identity version is kept apart from the file version below, and the two
             ' may differ.
@@ -190,12 +190,12 @@ Namespace Library.Assembly
             _assemblyVersionBuild = _assemblyObject.GetName.Version.Build.ToString
             _assemblyVersionRevision = _assemblyObject.GetName.Version.Revision.ToString
 
-            _assemblyFileVersionMajor = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).FileMajorPart.ToString
-            _assemblyFileVersionMinor = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).FileMinorPart.ToString
-            _assemblyFileVersionBuild = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).FileBuildPart.ToString
+            _assemblyFileVersionMajor = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).FileMajorPart.ToString
+            _assemblyFileVersionMinor = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).FileMinorPart.ToString
+            _assemblyFileVersionBuild = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).FileBuildPart.ToString
             ' The file version's private part is exposed as its revision.
-            _assemblyFileVersionRevision = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).FilePrivatePart.ToString
-            _assemblyInformationalVersion = FileVersionInfo.GetVersionInfo(_assemblyObject.Location.ToString).ProductVersion.ToString
+            _assemblyFileVersionRevision = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).FilePrivatePart.ToString
+            _assemblyInformationalVersion = FileVersionInfo.GetVersionInfo(_assemblyObject.Location).ProductVersion.ToString
         End Sub
 
         Private Sub Debug()

@@ -282,7 +282,7 @@ Public Module Utilities
                 Dim _match As Match = Regex.Match(newValue, _regex)
                 If DateTime.TryParseExact(_match.ToString(), "MM/dd/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, parsedDate) Then
                     newValue = parsedDate.ToString("MM/dd/yyyy")
-                ElseIf DateTime.TryParseExact(inputString.ToString(), "M/d/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, parsedDate) Then
+                ElseIf DateTime.TryParseExact(inputString, "M/d/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, parsedDate) Then
                     newValue = parsedDate.ToString("MM/dd/yyyy")
                 Else
                     newValue = Nothing
@@ -460,7 +460,7 @@ Public Module Utilities
         Dim stackString As String = Nothing
 
         For Each frame In trace.GetFrames()
-            stackString += frame.GetMethod.DeclaringType.Assembly.ManifestModule.Name.ToString & "<--"
+            stackString += frame.GetMethod.DeclaringType.Assembly.ManifestModule.Name & "<--"
         Next
 
         stackString = stackString.Substring(0, stackString.LastIndexOf("<--"))
