@@ -305,14 +305,14 @@ Public Class TaskForm
                     ' throws. The match ignores case, so "Excel" and "CSV" select the same
                     ' branches as "excel" and "csv".
                     Select Case _outputType.ToLower
-                        Case "excel".ToLower
+                        Case "excel"
                             ' ExcelSheet is passed through as the sheet name and may be Nothing.
                             GenerateExcelData(Me.FileName, Me.OutputView, Me.OutputStyle, Me.DateLatest, Me.DateOldest, Me.ExcelSheet)
-                        Case "xml".ToLower
+                        Case "xml"
                             GenerateXMLData(Me.FileName, Me.OutputView, Me.OutputStyle, Me.DateLatest, Me.DateOldest, Me.Indent)
-                        Case "json".ToLower
+                        Case "json"
                             GenerateJSONData(Me.FileName, Me.OutputView, Me.OutputStyle, Me.DateLatest, Me.DateOldest, Me.Indent)
-                        Case "csv".ToLower
+                        Case "csv"
                             GenerateCSVData(Me.FileName, Me.OutputView, Me.OutputStyle, Me.DateLatest, Me.DateOldest, Me.Delimiter)
                         ' An unknown type is only logged as information; no file is written and
                         ' the dialog still closes normally.

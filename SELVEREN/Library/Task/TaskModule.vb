@@ -320,15 +320,15 @@ Public Module TaskModule
 
                     For Each element In argumentInput
                         Select Case element.Key.ToLower
-                            Case "-overwrite".ToLower
+                            Case "-overwrite"
                                 ' Flags count by presence alone, so "-overwrite false" still
                                 ' yields "True" because the given value is never read.
                                 DictionaryUpdate(argumentOutput, "-overwrite", "True")
-                            Case "-indent".ToLower
+                            Case "-indent"
                                 DictionaryUpdate(argumentOutput, "-indent", "True")
                             Case "-dateRange".ToLower
                                 DictionaryUpdate(argumentOutput, "-dateRange", element.Value)
-                            Case "-delimiter".ToLower
+                            Case "-delimiter"
                                 DictionaryUpdate(argumentOutput, "-delimiter", element.Value)
                             Case "-outputStyle".ToLower
                                 DictionaryUpdate(argumentOutput, "-outputStyle", element.Value)
@@ -346,9 +346,9 @@ Public Module TaskModule
                                 DictionaryUpdate(argumentOutput, "-outputExcelSheet", element.Value)
                             ' Both dashed and undashed forms of these names are skipped without a
                             ' warning.
-                            Case "-jsget".ToLower
+                            Case "-jsget"
                                 Continue For
-                            Case "-jsget.exe".ToLower
+                            Case "-jsget.exe"
                                 Continue For
                             Case "jsget"
                                 Continue For

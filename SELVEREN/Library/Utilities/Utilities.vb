@@ -1077,12 +1077,12 @@ Public Module Utilities
         arguments.Add("JSGet.exe".ToLower)
         arguments.Add("-JSGet".ToLower)
         arguments.Add("-JSGet.exe".ToLower)
-        arguments.Add("-help".ToLower)
-        arguments.Add("-pause".ToLower)
-        arguments.Add("-about".ToLower)
-        arguments.Add("-silent".ToLower)
-        arguments.Add("-overwrite".ToLower)
-        arguments.Add("-indent".ToLower)
+        arguments.Add("-help")
+        arguments.Add("-pause")
+        arguments.Add("-about")
+        arguments.Add("-silent")
+        arguments.Add("-overwrite")
+        arguments.Add("-indent")
         arguments.Add("-credentialShow".ToLower)
         arguments.Add("-credentialSet".ToLower)
         arguments.Add("-credentialClear".ToLower)
@@ -1091,7 +1091,7 @@ Public Module Utilities
         arguments.Add("-dateLatest".ToLower)
         arguments.Add("-dateOldest".ToLower)
         arguments.Add("-dateRange".ToLower)
-        arguments.Add("-delimiter".ToLower)
+        arguments.Add("-delimiter")
         arguments.Add("-symbolHide".ToLower)
         arguments.Add("-symbolShow".ToLower)
         arguments.Add("-outputSet".ToLower)
@@ -1164,13 +1164,13 @@ Public Module Utilities
         ' Case-insensitive. "excel" maps to "xlsx" and anything unknown to "txt". outputType must
         ' not be Nothing.
         Select Case outputType.ToLower
-            Case "excel".ToLower
+            Case "excel"
                 Return "xlsx"
-            Case "xml".ToLower
+            Case "xml"
                 Return "xml"
-            Case "json".ToLower
+            Case "json"
                 Return "json"
-            Case "csv".ToLower
+            Case "csv"
                 Return "csv"
             Case Else
                 Return "txt"
