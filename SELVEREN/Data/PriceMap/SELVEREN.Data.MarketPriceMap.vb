@@ -180,35 +180,35 @@ Public Class MarketPriceMap
             If transpose Then
                 Select Case symbol
                     Case "F.CL"
-                        symbol = "CL".ToUpper
+                        symbol = "CL"
                     Case "F.GC"
-                        symbol = "GC".ToUpper
+                        symbol = "GC"
                     Case "F.QO"
-                        symbol = "QO".ToUpper
+                        symbol = "QO"
                     Case "F.HO"
-                        symbol = "HO".ToUpper
+                        symbol = "HO"
                     Case "F.RB"
-                        symbol = "RB".ToUpper
+                        symbol = "RB"
                     Case "F.C"
-                        symbol = "C".ToUpper
+                        symbol = "C"
                     Case "F.NG"
-                        symbol = "NG".ToUpper
+                        symbol = "NG"
                     Case "SP"
-                        symbol = "ES".ToUpper
+                        symbol = "ES"
                     Case "SP2"
-                        symbol = "ES2".ToUpper
+                        symbol = "ES2"
                     Case "ND"
-                        symbol = "NQ".ToUpper
+                        symbol = "NQ"
                     Case "ND2"
-                        symbol = "NQ2".ToUpper
+                        symbol = "NQ2"
                     Case "DF"
-                        symbol = "YM".ToUpper
+                        symbol = "YM"
                     Case "QG1"
-                        symbol = "QG".ToUpper
+                        symbol = "QG"
                     Case "SIA"
-                        symbol = "SI".ToUpper
+                        symbol = "SI"
                     Case "C 2"
-                        symbol = "C2".ToUpper
+                        symbol = "C2"
                     Case Else
                 End Select
             End If
