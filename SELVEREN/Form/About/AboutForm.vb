@@ -87,7 +87,7 @@ Public Class AboutForm
         'Copyright Notice textbox
         Me.CopyrightNoticeTextBox.Text = "Copyright © " & dt.Year.ToString() & " Example Holdings, Inc. All rights reserved. Please contact Example Holdings if you have any copyright related questions. Unauthorized distribution of this application and its data is strictly prohibited."
         'Size of border
-        Me.Size = New System.Drawing.Point(300, 280)
+        Me.Size = New System.Drawing.Size(300, 280)
     End Sub
     ''' <summary>
     ''' Link label clicked event

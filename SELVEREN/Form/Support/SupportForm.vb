@@ -85,7 +85,7 @@ Public Class SupportForm
 
         ' Size is the outer bounds, borders and caption included. That makes it larger than the
         ' designer's 394 x 261 client area.
-        Me.Size = New Point(394 + 16, 300)
+        Me.Size = New Size(394 + 16, 300)
 
     End Sub
 

@@ -12,7 +12,7 @@ Public Class TermsForm
         Me.TermsRichTextBox.Rtf = CStr(My.Resources.Resource1.ResourceManager.GetObject("TermsRTF"))
 
         ' Outer window size including borders; this overrides the designer's 494x421 client size.
-        Me.Size = CType(New Point(510, 460), Size)
+        Me.Size = New Size(510, 460)
     End Sub
 
     Private Sub CloseButton_Click(sender As System.Object, e As System.EventArgs) Handles CloseButton.Click
