@@ -238,12 +238,10 @@ Namespace Data.Indicator
                 ' 100, the legs are 6 and 4 and the average is 5.
                 Dim avg_T1_DIR_and_DIR_B As Double = (T1_minus_DIR + DIR_minus_B) / 2
 
-                Dim out As Double = 0.0
                 If fractionOutput = True Then
-                    out = ConvertDecimalToFraction(symbol, avg_T1_DIR_and_DIR_B)
                     ' Math.Round rounds halves to even by default, so 2.5 becomes 2 and 3.5
                     ' becomes 4.
-                    APMD = Math.Round(out)
+                    APMD = Math.Round(ConvertDecimalToFraction(symbol, avg_T1_DIR_and_DIR_B))
                 Else
                     APMD = avg_T1_DIR_and_DIR_B
                 End If

@@ -352,8 +352,7 @@ Namespace Data.Indicator
                dateOldest = (CType(listLatestDates.Last, DateTime))
             End If
 
-            Dim myDateTime As String = FormatDateStringToUSFormat(dateOldest.ToString("MM/dd/yyyy"))
-            Return myDateTime
+            Return FormatDateStringToUSFormat(dateOldest.ToString("MM/dd/yyyy"))
 
          Catch ex As Exception
 

@@ -268,9 +268,7 @@ Partial Public Class MarketIndicator
                     Dim date2 As Date = GetDisplayDateList.First
                     ' The "/" in this custom format is replaced by the current culture's date
                     ' separator, so the string passed on is not always slash-separated.
-                    Dim formatDate_Str As String = FormatDateStringToUSFormat(date2.ToString("MM/dd/yyyy"))
-
-                    Return formatDate_Str
+                    Return FormatDateStringToUSFormat(date2.ToString("MM/dd/yyyy"))
                 End If
 
                 Return Nothing
@@ -293,9 +291,7 @@ Partial Public Class MarketIndicator
                 ' the same as a null last date.
                 If (getDates.Last IsNot Nothing) Then
                     Dim date2 As Date = GetDisplayDateList.Last
-                    Dim formatDate_Str As String = FormatDateStringToUSFormat(date2.ToString("MM/dd/yyyy"))
-
-                    Return formatDate_Str
+                    Return FormatDateStringToUSFormat(date2.ToString("MM/dd/yyyy"))
                 End If
 
                 Return Nothing

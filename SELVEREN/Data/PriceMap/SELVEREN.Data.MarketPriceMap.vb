@@ -639,7 +639,6 @@ Public Class MarketPriceMap
                         'Need to move last digit down one decimal point
                         Dim leftString As String = Nothing
                         Dim rightString As String = Nothing
-                        Dim resultString As String = Nothing
                         Dim radixString As String = Nothing
                         ' Splits off the last character and puts the culture's decimal separator
                         ' in front of it. JY example: price "98" and fraction "35" give "9835",
@@ -651,8 +650,7 @@ Public Class MarketPriceMap
                         ' The separator comes from CurrentCulture, so under a culture that uses
                         ' "," the result reads "983,5".
                         radixString = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
-                        resultString = leftString + radixString + rightString
-                        value = resultString
+                        value = leftString + radixString + rightString
                     End If
 
                 Case GlobalDefine.OutputStyle.S031
@@ -2007,8 +2005,7 @@ Public Class MarketPriceMap
     Private Function GetPriceFromDescription(ByVal descriptionText As String) As String
         ' Sample Pattern - $8029.00
         Dim pattern As String = "[0-9]+(?:\.[0-9]*)?"
-        Dim result As Match = Regex.Match(descriptionText, pattern)
-        Return result.ToString
+        Return Regex.Match(descriptionText, pattern).ToString
     End Function
     ''' <summary>
     ''' Maps start-based offsets 0..24 to level names; these are the DIR-based names shifted by 12.

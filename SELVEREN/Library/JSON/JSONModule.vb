@@ -189,8 +189,7 @@ Namespace Library.JSON
                         iCount += 1
                     Next
                 Catch ex As Exception
-                    Dim jsLineNumber As Integer = lineIndex + 1
-                    WriteMessage("Indicator File Line: " & jsLineNumber.ToString, LogEntryType.ErrorEvent, False)
+                    WriteMessage("Indicator File Line: " & (lineIndex + 1).ToString, LogEntryType.ErrorEvent, False)
                     ' Any exception from a lookup or writer, for any contract, ends the whole run
                     ' here. It is logged and converted to a False result instead of being
                     ' rethrown. The Finally below still writes the partial buffer to outputFile.

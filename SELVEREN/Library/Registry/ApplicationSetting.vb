@@ -1267,8 +1267,7 @@ Public Module ApplicationSetting
     Public Function GetOutputFilename(ByVal inputString As String, fileName As String, profileName As String) As String
 
         If Not profileName Is Nothing Then
-            Dim mySubString As String = inputString.Replace(fileName, fileName & "_" & profileName)
-            inputString = mySubString
+            inputString = inputString.Replace(fileName, fileName & "_" & profileName)
         End If
         Return inputString
 

@@ -73,10 +73,7 @@ Public Module Utilities
     ''' </summary>
     Public Function PercentComplete(ByVal number As Integer, totalNumber As Integer) As String
 
-        Dim percent As String = Nothing
-        percent = FormatPercent(number / totalNumber, 0).ToString
-
-        Return percent
+        Return FormatPercent(number / totalNumber, 0)
 
     End Function
 
@@ -1117,20 +1114,16 @@ Public Module Utilities
 
         Try
             If originalPath.Contains("%HOMEPATH%") Then
-                Dim newPath As String = originalPath.Replace("%HOMEPATH%", Environment.GetFolderPath(Environment.SpecialFolder.UserProfile))
-                Return newPath
+                Return originalPath.Replace("%HOMEPATH%", Environment.GetFolderPath(Environment.SpecialFolder.UserProfile))
             End If
             If originalPath.Contains("%DOCUMENTS%") Then
-                Dim newPath As String = originalPath.Replace("%DOCUMENTS%", Environment.GetFolderPath(Environment.SpecialFolder.Personal))
-                Return newPath
+                Return originalPath.Replace("%DOCUMENTS%", Environment.GetFolderPath(Environment.SpecialFolder.Personal))
             End If
             If originalPath.Contains("%APPDATA%") Then
-                Dim newPath As String = originalPath.Replace("%APPDATA%", System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData))
-                Return newPath
+                Return originalPath.Replace("%APPDATA%", System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData))
             End If
             If originalPath.Contains("%JSDIR%") Then
-                Dim newPath As String = originalPath.Replace("%JSDIR%", Environment.GetFolderPath(Environment.SpecialFolder.Personal) & IO.Path.DirectorySeparatorChar & "SelmeRo")
-                Return newPath
+                Return originalPath.Replace("%JSDIR%", Environment.GetFolderPath(Environment.SpecialFolder.Personal) & IO.Path.DirectorySeparatorChar & "SelmeRo")
             End If
             Return originalPath
         Catch ex As Exception

@@ -184,8 +184,7 @@ Namespace Library.XML
                     Return True
 
                 Catch ex As Exception
-                    Dim n As Integer = errorCount + 1
-                    ApplicationLog.WriteMessage("Indicator File Line: " & n.ToString, ApplicationLog.LogEntryType.ErrorEvent, False)
+                    ApplicationLog.WriteMessage("Indicator File Line: " & (errorCount + 1).ToString, ApplicationLog.LogEntryType.ErrorEvent, False)
                     ApplicationLog.WriteException(ex, ID, "137", Nothing, False)
                     Return False
                 Finally
