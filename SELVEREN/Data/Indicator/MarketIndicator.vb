@@ -227,7 +227,7 @@ Partial Public Class MarketIndicator
             ' The sentinel set ID "00000010" is reported as "Default" on read only; the setter
             ' stores whatever it is given, so SetID can return a different string from the one
             ' assigned.
-            If _setID = "00000010" Then
+            If _setID = GlobalDefine.DefaultOutputSet Then
                 Return "Default"
             Else
                 Return _setID

@@ -229,7 +229,7 @@ Public Class LoginForm
             errorRetry = CInt(Library.Registry.ApplicationSetting.Load(Library.Registry.ApplicationSetting.RegistryPath.ElmeRix, Library.Registry.ApplicationSetting.RegistryValue.ErrorRetry))
         Catch ex1 As Exception
             Try
-                errorRetry = CInt("10")
+                errorRetry = CInt(Library.Registry.ApplicationSetting.ErrorRetryRegistryValueDefault)
             Catch ex As Exception
                 errorRetry = 1
             End Try
@@ -290,11 +290,11 @@ Public Class LoginForm
                     Library.Debug.ApplicationLog.WriteMessage("Loading default set: 00000010", Library.Debug.ApplicationLog.LogEntryType.InformationEvent, False)
 
                     'Try to download the default set
-                    DownloadTmpIndicatorFilename = Library.Utilities.Utilities.CreateTmpFilename("00000010", GlobalDefine.ProfileID, "indicator")
-                    DownloadTmpPriceMapFilename = Library.Utilities.Utilities.CreateTmpFilename("00000010", GlobalDefine.ProfileID, "pmap")
+                    DownloadTmpIndicatorFilename = Library.Utilities.Utilities.CreateTmpFilename(GlobalDefine.DefaultOutputSet, GlobalDefine.ProfileID, "indicator")
+                    DownloadTmpPriceMapFilename = Library.Utilities.Utilities.CreateTmpFilename(GlobalDefine.DefaultOutputSet, GlobalDefine.ProfileID, "pmap")
 
-                    IndicatorFilename = Library.Utilities.Utilities.CreateServerFilename("00000010", "indicator")
-                    PriceMapFilename = Library.Utilities.Utilities.CreateServerFilename("00000010", "pmap")
+                    IndicatorFilename = Library.Utilities.Utilities.CreateServerFilename(GlobalDefine.DefaultOutputSet, "indicator")
+                    PriceMapFilename = Library.Utilities.Utilities.CreateServerFilename(GlobalDefine.DefaultOutputSet, "pmap")
                     QuitButton.Enabled = True
                     Cursor = Cursors.Default
                 ElseIf (_downloadStatus = -2) Then

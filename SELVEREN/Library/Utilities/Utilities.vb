@@ -844,7 +844,7 @@ Public Module Utilities
         ' outputSet is left out when it is Nothing, "00000010" or "Default", or when it starts
         ' with "0" or "F". AndAlso keeps Substring from running on Nothing, but an empty string
         ' still reaches Substring, so outputSet must be Nothing or non-empty.
-        If (outputSet IsNot Nothing And outputSet <> "00000010" And outputSet <> "Default") AndAlso (outputSet.Substring(0, 1) <> "0" And outputSet.Substring(0, 1) <> "F") Then
+        If (outputSet IsNot Nothing And outputSet <> GlobalDefine.DefaultOutputSet And outputSet <> "Default") AndAlso (outputSet.Substring(0, 1) <> "0" And outputSet.Substring(0, 1) <> "F") Then
             argumentString += "-outputSet=" & outputSet & " "
         End If
         If dateLatest IsNot Nothing Then argumentString += "-dateLatest=" & dateLatest & " "
