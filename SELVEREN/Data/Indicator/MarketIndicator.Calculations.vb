@@ -71,9 +71,9 @@ Namespace Data.Indicator
 
 
         ''' <summary>
-        ''' Returns a column index from 0 to 9 for where the stop level ST sits against the UP, DIR,
-        ''' MCC, DP and lower target prices. It returns -1 for an "N/A" symbol, when no rule
-        ''' matches, or on error.
+        ''' Returns a column index from 0 to 9 for where the stop level ST sits against the first
+        ''' upper target (UL01), UP, DIR, DP and the first lower target (DL01). It returns -1 for
+        ''' an "N/A" symbol, when no rule matches, or on error.
         ''' </summary>
         Private Function FindMSBColumn(inputDate As String, inputSymbol As String, marketPriceMap As MarketPriceMap) As Integer
             Try
@@ -84,17 +84,17 @@ Namespace Data.Indicator
 
                 Dim displayDate As String = ""
 
-                Dim mcc_IND_price As Double
-                Dim msb_IND_UP As Double
+                Dim dirPrice As Double
+                Dim ut1Price As Double
                 Dim msb_IND_ST As Double
                 Dim col As Integer = 0
                 Dim foundIt As Integer = 0
                 Dim foundInputDate As Boolean = False
                 Dim ST_row_index As Integer = 0
 
-                Dim dbl_dp As Double
+                Dim dt1Price As Double
                 Dim mds_IND_DP As Double
-                Dim mds_IND_DIR As Double
+                Dim upPrice As Double
 
                 Dim isMccColumn As Boolean = True
 
@@ -109,11 +109,11 @@ Namespace Data.Indicator
                         If marketPriceMap.Dir(inputDateKeyIndex) = "-1" Then
                             ' Each level is rebuilt from its whole and fractional parts as
                             ' "Price.Diff" before conversion.
-                            mcc_IND_price = ConvertInternationalStringToDouble(marketPriceMap.Price(inputDateKeyIndex) & "." & marketPriceMap.Diff(inputDateKeyIndex))
+                            dirPrice = ConvertInternationalStringToDouble(marketPriceMap.Price(inputDateKeyIndex) & "." & marketPriceMap.Diff(inputDateKeyIndex))
                         End If
 
                         If marketPriceMap.UPDP(inputDateKeyIndex) = "0" Then
-                            mds_IND_DIR = ConvertInternationalStringToDouble(marketPriceMap.Price(inputDateKeyIndex) & "." & marketPriceMap.Diff(inputDateKeyIndex))
+                            upPrice = ConvertInternationalStringToDouble(marketPriceMap.Price(inputDateKeyIndex) & "." & marketPriceMap.Diff(inputDateKeyIndex))
                         End If
 
                         If marketPriceMap.UPDP(inputDateKeyIndex) = "-1" Then
@@ -140,13 +140,13 @@ Namespace Data.Indicator
                         If foundInputDate = True Then
                             If marketPriceMap.TargetNum(marketPriceMapLoopIndex) = "1" Then
 
-                                ' A target equal to the MCC price sets neither UP nor the lower
-                                ' target, so both stay at their earlier value.
-                                If ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex)) > ConvertInternationalStringToDouble(mcc_IND_price) Then
-                                    msb_IND_UP = ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex))
+                                ' A target equal to the DIR price sets neither the upper nor the
+                                ' lower target, so both stay at their earlier value.
+                                If ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex)) > ConvertInternationalStringToDouble(dirPrice) Then
+                                    ut1Price = ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex))
                                 Else
-                                    If ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex)) < ConvertInternationalStringToDouble(mcc_IND_price) Then
-                                        dbl_dp = ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex))
+                                    If ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex)) < ConvertInternationalStringToDouble(dirPrice) Then
+                                        dt1Price = ConvertInternationalStringToDouble(marketPriceMap.Price(marketPriceMapLoopIndex) & "." & marketPriceMap.Diff(marketPriceMapLoopIndex))
                                     End If
                                 End If
 
@@ -160,27 +160,27 @@ Namespace Data.Indicator
 
                 ' The branches are tested in order and the first true one wins, so reordering them
                 ' changes the column. A level not found for the date stays 0 and is still
-                ' compared; a missing DIR, for example, makes the third branch test 0 < ST. If no
+                ' compared; a missing UP, for example, makes the third branch test 0 < ST. If no
                 ' entry matched at all, isMccColumn is still True and the column is 0.
                 If isMccColumn = True Then
                     col = 0
-                ElseIf msb_IND_ST > msb_IND_UP Then
+                ElseIf msb_IND_ST > ut1Price Then
                     col = 1
-                ElseIf msb_IND_ST = msb_IND_UP Then
+                ElseIf msb_IND_ST = ut1Price Then
                     col = 2
-                ElseIf mds_IND_DIR < msb_IND_ST And msb_IND_ST < msb_IND_UP Then
+                ElseIf upPrice < msb_IND_ST And msb_IND_ST < ut1Price Then
                     col = 3
-                ElseIf msb_IND_ST = mds_IND_DIR Then
+                ElseIf msb_IND_ST = upPrice Then
                     col = 4
-                ElseIf msb_IND_ST = mcc_IND_price Then
+                ElseIf msb_IND_ST = dirPrice Then
                     col = 5
                 ElseIf msb_IND_ST = mds_IND_DP Then
                     col = 6
-                ElseIf mds_IND_DP > msb_IND_ST And msb_IND_ST > dbl_dp Then
+                ElseIf mds_IND_DP > msb_IND_ST And msb_IND_ST > dt1Price Then
                     col = 7
-                ElseIf msb_IND_ST = dbl_dp Then
+                ElseIf msb_IND_ST = dt1Price Then
                     col = 8
-                ElseIf msb_IND_ST < dbl_dp Then
+                ElseIf msb_IND_ST < dt1Price Then
                     col = 9
                 Else
                     col = -1

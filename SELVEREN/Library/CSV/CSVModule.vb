@@ -224,11 +224,11 @@ Namespace Library.CSV
             ' plus one.
             Dim j As Integer = 0
             Dim sb As New System.Text.StringBuilder
-            ' This variable holds the tick size first and is then reused for each _D value. Each
-            ' value is formatted into marketTickSizeFmt before it is appended.
-            Dim marketTickSize As Double = 0.0
+            ' numericValue holds the tick size first and is then reused for each _D value. Each
+            ' value is formatted into formattedValue before it is appended.
+            Dim numericValue As Double = 0.0
 
-            Dim marketTickSizeFmt As String = Nothing
+            Dim formattedValue As String = Nothing
             Try
                 ' The TST layout does not depend on any view. Every row has 29 fields: 14 always
                 ' filled, 11 price-map metric and R cells, and 4 alternate symbol and R cells.
@@ -270,11 +270,11 @@ Namespace Library.CSV
                     sb.Append(argDelimiter)
                     sb.Append(marketIndicator.DC(index, GlobalDefine.OutputStyle.S001))
                     sb.Append(argDelimiter)
-                    marketTickSize = marketIndicator.MarketTickSize(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True))
+                    numericValue = marketIndicator.MarketTickSize(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True))
                     ' N8 always gives eight decimals, so a tick size of 0.25 becomes 0.25000000.
                     ' The N format follows the current culture's decimal and group separators.
-                    marketTickSizeFmt = marketTickSize.ToString("N8")
-                    sb.Append(marketTickSizeFmt)
+                    formattedValue = numericValue.ToString("N8")
+                    sb.Append(formattedValue)
                     sb.Append(argDelimiter)
 
                     ' As in CreateCSVFile, And runs SetPriceMapStartIndex for every record,
@@ -283,30 +283,30 @@ Namespace Library.CSV
                     If (marketIndicator.PmapStatus(index) And marketPriceMap.SetPriceMapStartIndex(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True), marketIndicator.DisplayDate(index))) Then
                         sb.Append(CStr(marketIndicator.APMD(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
                         sb.Append(argDelimiter)
-                        marketTickSize = marketIndicator.APMD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
+                        numericValue = marketIndicator.APMD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
                         ' Decimal places come from SymbolDecimalLength for this symbol. With a
                         ' length of 2, a value of 1.5 is written as 1.50. The _T column before it
                         ' goes through CStr without this formatting.
-                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
-                        sb.Append(marketTickSizeFmt)
+                        formattedValue = numericValue.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        sb.Append(formattedValue)
                         sb.Append(argDelimiter)
                         sb.Append(CStr(marketIndicator.VAR(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
                         sb.Append(argDelimiter)
-                        marketTickSize = marketIndicator.VAR_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
-                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
-                        sb.Append(marketTickSizeFmt)
+                        numericValue = marketIndicator.VAR_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
+                        formattedValue = numericValue.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        sb.Append(formattedValue)
                         sb.Append(argDelimiter)
                         sb.Append(CStr(marketIndicator.AD(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
                         sb.Append(argDelimiter)
-                        marketTickSize = marketIndicator.AD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
-                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
-                        sb.Append(marketTickSizeFmt)
+                        numericValue = marketIndicator.AD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
+                        formattedValue = numericValue.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        sb.Append(formattedValue)
                         sb.Append(argDelimiter)
                         sb.Append(CStr(marketIndicator.MSD(index, marketPriceMap, GlobalDefine.OutputStyle.S001)))
                         sb.Append(argDelimiter)
-                        marketTickSize = marketIndicator.MSD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
-                        marketTickSizeFmt = marketTickSize.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
-                        sb.Append(marketTickSizeFmt)
+                        numericValue = marketIndicator.MSD_D(index, marketPriceMap, GlobalDefine.OutputStyle.S001, True)
+                        formattedValue = numericValue.ToString("F" & marketPriceMap.SymbolDecimalLength(marketIndicator.MarketSymbol(index, GlobalDefine.OutputStyle.S001, True)).ToString)
+                        sb.Append(formattedValue)
                         sb.Append(argDelimiter)
                         ' The three R readings, in styles S002, S003 and S004, fill JS_R_S, JS_R_W
                         ' and JS_R_D in that order.

@@ -29,7 +29,7 @@ Namespace Library.XML
                                Optional ByRef progressBar As Windows.Forms.ProgressBar = Nothing,
                                Optional ByRef progressPercent As Windows.Forms.TextBox = Nothing) As Boolean
 
-            Dim errorCount As Integer = 0
+            Dim currentIndex As Integer = 0
             Dim xmlSettings As XmlWriterSettings
             ' The optional xmlNS defaults on the writer functions below repeat this URI.
             ' CreateXMLFile always passes it explicitly, so the defaults only apply to other
@@ -73,9 +73,9 @@ Namespace Library.XML
                     Dim n As Integer = 1
 
                     For Each s As Integer In outputList
-                        ' errorCount holds the list value of the contract being written, not a
-                        ' count of errors. The Catch uses it to report where writing stopped.
-                        errorCount = s
+                        ' currentIndex holds the list value, the record index, of the contract
+                        ' being written. The Catch uses it to report where writing stopped.
+                        currentIndex = s
                         xmlWriter.WriteStartElement("JS", "Contract", XMLNamespace)
                         ' The Type lookup always uses the S001 form of the symbol, regardless of
                         ' outputStyle. Only the Symbol element below follows the chosen style. The
@@ -184,7 +184,7 @@ Namespace Library.XML
                     Return True
 
                 Catch ex As Exception
-                    ApplicationLog.WriteMessage("Indicator File Line: " & (errorCount + 1).ToString, ApplicationLog.LogEntryType.ErrorEvent, False)
+                    ApplicationLog.WriteMessage("Indicator File Line: " & (currentIndex + 1).ToString, ApplicationLog.LogEntryType.ErrorEvent, False)
                     ApplicationLog.WriteException(ex, ID, "137", Nothing, False)
                     Return False
                 Finally
