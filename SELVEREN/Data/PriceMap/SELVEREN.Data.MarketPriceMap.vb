@@ -1961,7 +1961,7 @@ Public Class MarketPriceMap
             ' A distance over 12 is outside the ladder, so that level is moved to the end row,
             ' UL09 or DL09. Example: DIR at 112 and +c at 96 give upDistance 16, so +c becomes row
             ' 100. A +c that was never found keeps -1, which gives upDistance = DIR + 1; that
-            ' exceeds 12 once DIR is at index 12 or more.
+            ' exceeds 12 once DIR is at index 12 or more. A -c that was never found goes to DL09.
             downDistance = _minusCIndex - _pricemapDirIndex
             '   +c (upDistance)
             '       Check if we have UL09 (13 measured in array index)
