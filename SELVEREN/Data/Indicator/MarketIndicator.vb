@@ -346,8 +346,6 @@ Partial Public Class MarketIndicator
 
             If transpose Then
                 value = transformation.SystemMarketSymbol(value)
-            Else
-                _marketSymbol(index) = value
             End If
 
             _marketSymbol(index) = value
