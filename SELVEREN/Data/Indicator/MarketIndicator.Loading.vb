@@ -62,11 +62,11 @@ Namespace Data.Indicator
                   End If
 
                   'check to see if first record
-                  If parsedFile.LineNumber = 3 OrElse (parsedFile.LineNumber = -1 AndAlso _listDate.Length = 2) Then
+                  If _listDate.Length = 2 Then
 
                      'get current date-id pair
                      dateCurrent = FormatDateStringToUSFormat(curFields(0))
-                     ' LineNumber 3 is the first data record; its date becomes the reference.
+                     ' Slot 1 takes the first data record; its date becomes the reference.
                      ' After this, only the first row of each new ID block is compared with it, so
                      ' rows must be grouped by ID; a block starting on another date is logged as
                      ' old data.
