@@ -143,8 +143,13 @@ Public Class LoginTests
 
     <Fact>
     Public Sub ReloadReplacesTheLoadedData()
+        ' With the debug setting on, the downloaded files stay in the download folder.
+        Dim downloads As DirectoryInfo = Directory.CreateDirectory(GlobalDefine.DownloadTmpDirectory)
+        Dim kept As Integer = downloads.GetFiles("*_indicator.csv").Length
+        Assert.True(ApplicationSetting.Save(ApplicationSetting.RegistryPath.ElmeRix, ApplicationSetting.RegistryValue.SaveTempDownloadDataFiles, "True"))
         Try
             Reload()
+            Assert.Equal(kept + 1, downloads.GetFiles("*_indicator.csv").Length)
 
             Dim form As ElmeRixForm = TestData.StartedForm()
             Assert.Equal({"CL", "ES", "GC", "NQ"}, form.ComboBox12_Futures_Symbols.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
@@ -152,6 +157,7 @@ Public Class LoginTests
             Assert.Equal("Default", ApplicationDefine.MarketIndicator.SetID)
             Assert.Equal("Ready.", form.StatusStrip1_Status.Text)
         Finally
+            ApplicationSetting.Save(ApplicationSetting.RegistryPath.ElmeRix, ApplicationSetting.RegistryValue.SaveTempDownloadDataFiles, "False")
             ReloadSample()
         End Try
         Assert.Equal(5, ApplicationDefine.MarketIndicator.GetSymbolCount())

@@ -640,6 +640,11 @@ Public Module ApplicationSetting
                             GetRegistryPathString(RegistryPath.ElmeRix),
                             AutoRefreshStartRegistryValue,
                             newSetting)
+                        Case RegistryValue.SaveTempDownloadDataFiles
+                            WriteRegistryString(
+                            GetRegistryPathString(RegistryPath.ElmeRix),
+                            SaveTempDownloadDataFilesRegistryValue,
+                            newSetting)
                         Case RegistryValue.ApplicationLogEnable
                             WriteRegistryString(
                             GetRegistryPathString(RegistryPath.ElmeRix),
@@ -781,6 +786,11 @@ Public Module ApplicationSetting
                             GetRegistryPathString(RegistryPath.JSSheet),
                             ThreadEnableRegistryValue,
                             newSetting)
+                        Case RegistryValue.SaveTempDownloadDataFiles
+                            WriteRegistryString(
+                            GetRegistryPathString(RegistryPath.JSSheet),
+                            SaveTempDownloadDataFilesRegistryValue,
+                            newSetting)
                         Case RegistryValue.ApplicationLogEnable
                             WriteRegistryString(
                             GetRegistryPathString(RegistryPath.JSSheet),
@@ -825,6 +835,11 @@ Public Module ApplicationSetting
                             WriteRegistryString(
                             GetRegistryPathString(RegistryPath.JSGet),
                             ServerAddressRegistryValue,
+                            newSetting)
+                        Case RegistryValue.SaveTempDownloadDataFiles
+                            WriteRegistryString(
+                            GetRegistryPathString(RegistryPath.JSGet),
+                            SaveTempDownloadDataFilesRegistryValue,
                             newSetting)
                         Case RegistryValue.ApplicationLogEnable
                             WriteRegistryString(
