@@ -66,6 +66,13 @@ Public Class ScriptTests
                   End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OutputPathKeepsTheNetworkShareStartOfItsDirectory()
+        Dim expected As String = "\\server\share" & Path.DirectorySeparatorChar & "report.csv"
+        Assert.Equal(expected, SELVEREN.Library.Utilities.Utilities.BuildOutputFilename("\\server\share", "report", "csv"))
+        Assert.Equal(expected, SELVEREN.Library.Utilities.Utilities.GetOutputFile("\\server\share", "report", "csv"))
+    End Sub
+
     <Theory>
     <InlineData("-outputView=11 -bogus=1", "Invalid argument: -bogus")>
     <InlineData("-outputView=11 -outputType=csv -outputType=csv", "Duplicate argument: -outputType")>

@@ -813,10 +813,11 @@ Public Module Utilities
         Dim returnString As String = Nothing
         Try
             ' Parts are joined with the directory separator ("\" on Windows) and doubled "\" are
-            ' then collapsed. Directory "C:\out\", name "report" and extension ".csv" become
+            ' then collapsed, but for the first character, which keeps the "\\" of a network
+            ' share. Directory "C:\out\", name "report" and extension ".csv" become
             ' "C:\out\report.csv". Any ".." in the parts is reduced to "." as well.
             returnString = argOutputDirectory & IO.Path.DirectorySeparatorChar & argOutputFilename & "." & argOutputExtension
-            returnString = returnString.Replace("\\", "\")
+            returnString = returnString.Substring(0, 1) & returnString.Substring(1).Replace("\\", "\")
             returnString = returnString.Replace("..", ".")
             Return returnString
         Catch ex As Exception
@@ -835,7 +836,7 @@ Public Module Utilities
                                         Optional ByVal symbolShow As String = Nothing,
                                         Optional ByVal symbolHide As String = Nothing) As String
 
-        Dim argumentString As String = Nothing
+        Dim argumentString As String = ""
 
         ' Arguments are added in a fixed order as "-name=value ", and only when they differ from
         ' the default. Values are written unquoted.
@@ -1141,7 +1142,7 @@ Public Module Utilities
             ' Joins and collapses the same way as BuildOutputFilename. On failure it also prints
             ' the extension to the console.
             returnString = argOutputDirectory & IO.Path.DirectorySeparatorChar & argOutputFilename & "." & argOutputExtension
-            returnString = returnString.Replace("\\", "\")
+            returnString = returnString.Substring(0, 1) & returnString.Substring(1).Replace("\\", "\")
             returnString = returnString.Replace("..", ".")
             Return returnString
         Catch ex As Exception
