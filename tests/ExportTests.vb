@@ -12,10 +12,12 @@ Public Class ExportTests
     Private Const SelectedDate As String = "12/10/2026"
     Private ReadOnly Symbols As String() = {"ES", "NQ", "GC", "CL", "SPY"}
 
-    ''' <summary>Runs the export into a file that already exists, as the menu may be asked to.</summary>
-    Private Shared Function Export(task As TaskForm.TaskType, extension As String, Optional onProgress As Action(Of TaskForm, String) = Nothing) As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), "ElmeRixExport_" & Guid.NewGuid().ToString("N") & extension)
-        IO.File.WriteAllText(file, New String("Z"c, 200000))
+    ''' <summary>Runs the export into a file that already exists, as the menu may be asked to, or into the path given.</summary>
+    Private Shared Function Export(task As TaskForm.TaskType, extension As String, Optional onProgress As Action(Of TaskForm, String) = Nothing, Optional file As String = Nothing) As String
+        If file Is Nothing Then
+            file = Path.Combine(Path.GetTempPath(), "ElmeRixExport_" & Guid.NewGuid().ToString("N") & extension)
+            IO.File.WriteAllText(file, New String("Z"c, 200000))
+        End If
         Dim sample = TestData.LoadSample()
         Using form As New TaskForm
             form.MarketIndicator = sample.Item1
@@ -83,6 +85,23 @@ Public Class ExportTests
         Dim lines = IO.File.ReadAllLines(file)
         Assert.Equal(2, lines.Length)
         Assert.StartsWith(SelectedDate & ",ES,", lines(1))
+    End Sub
+
+    <Fact>
+    Public Sub ExportIntoAPathThatCannotBeWrittenShowsItsErrorBox()
+        ' A folder stands where the file would go.
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ElmeRixExport_" & Guid.NewGuid().ToString("N"))).FullName
+        For Each task In {TaskForm.TaskType.Export_2_XML, TaskForm.TaskType.Export_2_JSON, TaskForm.TaskType.Export_2_US_CSV}
+            Dim shown As Windows.Forms.Form = Nothing
+            WhenShown(Of Windows.Forms.Form)(Sub(box)
+                                                 shown = box
+                                                 box.Close()
+                                             End Sub, Function(f) Not TypeOf f Is TaskForm AndAlso Not TypeOf f Is ElmeRixForm)
+            Export(task, "", file:=folder)
+            Assert.NotNull(shown)
+            Assert.False(TypeOf shown Is ThreadExceptionDialog, shown.Text)
+        Next
+        Assert.True(Directory.Exists(folder))
     End Sub
 
 End Class

@@ -95,8 +95,7 @@ Namespace Library.CSV
 
                 ' An empty list leaves only the header, if the view has one, returns True and
                 ' never calls ProgressUpdate. A list of Nothing makes For Each throw; the
-                ' exception is logged and False is returned, though the header is still written to
-                ' the file.
+                ' exception is logged and False is returned, and no file is written.
                 For Each index As Integer In outputList
 
                     j = index
@@ -177,24 +176,30 @@ Namespace Library.CSV
                 'log exception
                 ApplicationLog.WriteException(ex, ID, "119", Nothing, False)
 
-                ' Finally still writes the file before this value reaches the caller.
+                ' Finally then leaves the file as it was.
                 Return False
 
             Finally
 
                 'compose file
-                Using sw As StreamWriter = New StreamWriter(outputFile)
-                    ' This block runs after a normal finish, after an early stop and after a
-                    ' caught exception. The file therefore always holds the header plus every row
-                    ' built so far. A row cut short by an exception is written as far as it got,
-                    ' with no line end. StreamWriter given a path creates or overwrites the file
-                    ' and writes UTF-8 without a byte order mark. An exception while opening or
-                    ' writing the file is not caught here; it reaches the caller in place of the
-                    ' Boolean result.
-                    sw.Write(sb.ToString)
-                    sw.Close()
-                    sw.Dispose()
-                End Using
+                ' CreateCSVFile holds the value returned above, so only a finished or stopped run
+                ' is written.
+                If CreateCSVFile Then
+                    Try
+                        Using sw As StreamWriter = New StreamWriter(outputFile)
+                            ' The file holds the header plus every row built so far.
+                            ' StreamWriter given a path creates or overwrites the file and writes
+                            ' UTF-8 without a byte order mark. A file that cannot be opened or
+                            ' written is logged and turns the result to False.
+                            sw.Write(sb.ToString)
+                            sw.Close()
+                            sw.Dispose()
+                        End Using
+                    Catch ex As Exception
+                        ApplicationLog.WriteException(ex, ID, "120", Nothing, False)
+                        CreateCSVFile = False
+                    End Try
+                End If
 
             End Try
 
@@ -385,20 +390,28 @@ Namespace Library.CSV
                 'log exception
                 ApplicationLog.WriteException(ex, ID, "119", Nothing, False)
 
-                ' Finally still writes the file before this value reaches the caller.
+                ' Finally then leaves the file as it was.
                 Return False
 
             Finally
 
                 'compose file
-                Using sw As StreamWriter = New StreamWriter(outputFile)
-                    ' As in CreateCSVFile, this runs on every exit path. The file gets the header
-                    ' plus every row built so far, and is overwritten if it exists. A failure
-                    ' opening or writing it reaches the caller instead of the result.
-                    sw.Write(sb.ToString)
-                    sw.Close()
-                    sw.Dispose()
-                End Using
+                ' As in CreateCSVFile, only a finished or stopped run is written.
+                If CreateTSTFile Then
+                    Try
+                        Using sw As StreamWriter = New StreamWriter(outputFile)
+                            ' The file gets the header plus every row built so far, and is
+                            ' overwritten if it exists. A failure opening or writing it is logged
+                            ' and turns the result to False.
+                            sw.Write(sb.ToString)
+                            sw.Close()
+                            sw.Dispose()
+                        End Using
+                    Catch ex As Exception
+                        ApplicationLog.WriteException(ex, ID, "120", Nothing, False)
+                        CreateTSTFile = False
+                    End Try
+                End If
 
             End Try
 

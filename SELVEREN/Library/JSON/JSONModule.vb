@@ -22,7 +22,7 @@ Namespace Library.JSON
         ''' holding Count and a Contract array, with one Contract object per entry in outputList.
         ''' Each Contract carries Type, Symbol, Date, Description and an Indicators object whose
         ''' groups depend on outputView. Returns True after a full run or an early stop through
-        ''' runFlag, and False after an exception has been logged.
+        ''' runFlag, and False once an exception or a file that cannot be written has been logged.
         ''' </summary>
         Public Function CreateJSONFile(ByVal outputFile As String, _
                                     ByVal outputList As List(Of Integer), _
@@ -36,6 +36,7 @@ Namespace Library.JSON
                                     Optional ByRef progressBar As Windows.Forms.ProgressBar = Nothing, _
                                     Optional ByRef progressPercent As Windows.Forms.TextBox = Nothing) As Boolean
             Dim lineIndex As Integer = 0
+            Dim failed As Boolean = False
             ' The whole document is built in memory and copied to the file only in Finally. Memory
             ' therefore grows with the number of contracts and indicator groups, and nothing
             ' reaches the disk before the loop ends.
@@ -192,8 +193,9 @@ Namespace Library.JSON
                     WriteMessage("Indicator File Line: " & (lineIndex + 1).ToString, LogEntryType.ErrorEvent, False)
                     ' Any exception from a lookup or writer, for any contract, ends the whole run
                     ' here. It is logged and converted to a False result instead of being
-                    ' rethrown. The Finally below still writes the partial buffer to outputFile.
+                    ' rethrown. The Finally below then leaves outputFile as it was.
                     WriteException(ex, ID, "166", Nothing, False)
+                    failed = True
                     Return False
                 Finally
                     ' These four closers end the Contract array, the Contracts object, the JSData
@@ -208,22 +210,28 @@ Namespace Library.JSON
                     ' The file is opened only here, after the loop has ended, so until then any
                     ' existing file at outputFile is left as it was. A StreamWriter built from a
                     ' path alone creates or overwrites the file and writes UTF-8 without a byte
-                    ' order mark. Finally also runs after the Catch's Return False, so a failed
-                    ' run still writes the document built up to the failure before False reaches
-                    ' the caller.
-                    Using output = New StreamWriter(outputFile)
-                        output.Write(stringBuilder.ToString)
-                        output.Close()
-                        output.Dispose()
-                    End Using
+                    ' order mark. Finally also runs after the Catch's Return False; a failed run
+                    ' writes nothing. A file that cannot be written is logged and gives False.
+                    If Not failed Then
+                        Try
+                            Using output = New StreamWriter(outputFile)
+                                output.Write(stringBuilder.ToString)
+                                output.Close()
+                                output.Dispose()
+                            End Using
+                        Catch ex As Exception
+                            WriteException(ex, ID, "167", Nothing, False)
+                            failed = True
+                        End Try
+                    End If
                     writer.Close()
                     stringWriter.Close()
                     stringWriter.Dispose()
                 End Try
             End Using
-            ' Reached after a full run or after a stop through runFlag. Only the Catch returns
-            ' False.
-            Return True
+            ' Reached after a full run or after a stop through runFlag, False when the file could
+            ' not be written.
+            Return Not failed
         End Function
 #End Region
 

@@ -17,8 +17,8 @@ Namespace Library.XML
         ''' <summary>
         ''' Writes one Contract element per value in outputList, using each value as an index into
         ''' marketIndicator. Returns True when the loop finishes or is stopped through runFlag.
-        ''' Returns False when writing throws: the exception is logged, and the file is still closed
-        ''' with whatever was written.
+        ''' Returns False when the file cannot be opened or writing throws: the exception is logged,
+        ''' and an opened file is still closed with whatever was written.
         ''' </summary>
         Function CreateXMLFile(outputFile As String, ByVal outputList As List(Of Integer), ByVal outputView As OutputView,
                                ByVal outputStyle As OutputStyle,
@@ -46,11 +46,17 @@ Namespace Library.XML
                 xmlSettings.Indent = False
             End If
 
-            ' The writer is created outside the Try, so a path that cannot be opened reaches the
-            ' caller as an exception rather than a False result. End Using runs after the Finally
-            ' below, so on failure a partial file holding the contracts written so far is left at
-            ' outputFile.
-            Using xmlWriter As XmlWriter = XmlWriter.Create(outputFile, xmlSettings)
+            ' A path that cannot be opened is logged and gives False, as a failure while writing
+            ' does. End Using runs after the Finally below, so on failure a partial file holding
+            ' the contracts written so far is left at outputFile.
+            Dim openedWriter As XmlWriter
+            Try
+                openedWriter = XmlWriter.Create(outputFile, xmlSettings)
+            Catch ex As Exception
+                ApplicationLog.WriteException(ex, ID, "138", Nothing, False)
+                Return False
+            End Try
+            Using xmlWriter As XmlWriter = openedWriter
                 Try
                     xmlWriter.WriteStartDocument()
 
