@@ -183,23 +183,8 @@ Namespace Library.CSV
 
                 'compose file
                 ' CreateCSVFile holds the value returned above, so only a finished or stopped run
-                ' is written.
-                If CreateCSVFile Then
-                    Try
-                        Using sw As StreamWriter = New StreamWriter(outputFile)
-                            ' The file holds the header plus every row built so far.
-                            ' StreamWriter given a path creates or overwrites the file and writes
-                            ' UTF-8 without a byte order mark. A file that cannot be opened or
-                            ' written is logged and turns the result to False.
-                            sw.Write(sb.ToString)
-                            sw.Close()
-                            sw.Dispose()
-                        End Using
-                    Catch ex As Exception
-                        ApplicationLog.WriteException(ex, ID, "120", Nothing, False)
-                        CreateCSVFile = False
-                    End Try
-                End If
+                ' is written: the header plus every row built so far.
+                If CreateCSVFile Then CreateCSVFile = WriteFile(outputFile, sb)
 
             End Try
 
@@ -397,24 +382,29 @@ Namespace Library.CSV
 
                 'compose file
                 ' As in CreateCSVFile, only a finished or stopped run is written.
-                If CreateTSTFile Then
-                    Try
-                        Using sw As StreamWriter = New StreamWriter(outputFile)
-                            ' The file gets the header plus every row built so far, and is
-                            ' overwritten if it exists. A failure opening or writing it is logged
-                            ' and turns the result to False.
-                            sw.Write(sb.ToString)
-                            sw.Close()
-                            sw.Dispose()
-                        End Using
-                    Catch ex As Exception
-                        ApplicationLog.WriteException(ex, ID, "120", Nothing, False)
-                        CreateTSTFile = False
-                    End Try
-                End If
+                If CreateTSTFile Then CreateTSTFile = WriteFile(outputFile, sb)
 
             End Try
 
+        End Function
+
+        ''' <summary>
+        ''' Writes the built text to outputFile for both create functions. StreamWriter given a path
+        ''' creates or overwrites the file and writes UTF-8 without a byte order mark. A file that
+        ''' cannot be opened or written is logged and gives False.
+        ''' </summary>
+        Private Function WriteFile(ByVal outputFile As String, ByVal sb As StringBuilder) As Boolean
+            Try
+                Using sw As StreamWriter = New StreamWriter(outputFile)
+                    sw.Write(sb.ToString)
+                    sw.Close()
+                    sw.Dispose()
+                End Using
+                Return True
+            Catch ex As Exception
+                ApplicationLog.WriteException(ex, ID, "120", Nothing, False)
+                Return False
+            End Try
         End Function
 
         ''' <summary>
